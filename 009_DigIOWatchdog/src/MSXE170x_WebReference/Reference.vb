@@ -1445,4 +1445,306 @@ Namespace MSXE170x_WebReference
         End Function
     End Class
     
+    ''' <summary>
+    ''' The status every call answers with: the function's return code and the module's system
+    ''' error number. A value type, so a caller's variable holds one even when the call threw.
+    ''' </summary>
+    <System.Xml.Serialization.SoapTypeAttribute([Namespace]:="http://tempuri.org/MSXE170x.xsd")>  _
+    Public Structure DefaultResponse
+        
+        Public iReturnValue As Integer
+        
+        Public syserrno As Integer
+    End Structure
+    
+    Public Delegate Sub DigitalIOGetNumberCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOGetNumberCompletedEventArgs)
+    
+    Partial Public Class DigitalIOGetNumberCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOInitPortConfigurationCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOInitPortConfigurationCompletedEventArgs)
+    
+    Partial Public Class DigitalIOInitPortConfigurationCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOReadChannelValueCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOReadChannelValueCompletedEventArgs)
+    
+    Partial Public Class DigitalIOReadChannelValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOReadAllChannelsValueCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOReadAllChannelsValueCompletedEventArgs)
+    
+    Partial Public Class DigitalIOReadAllChannelsValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOWriteChannelValueCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOWriteChannelValueCompletedEventArgs)
+    
+    Partial Public Class DigitalIOWriteChannelValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOWriteAllChannelsValueCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOWriteAllChannelsValueCompletedEventArgs)
+    
+    Partial Public Class DigitalIOWriteAllChannelsValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOReleasePortConfigurationCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOReleasePortConfigurationCompletedEventArgs)
+    
+    Partial Public Class DigitalIOReleasePortConfigurationCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIOTestShortCircuitCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIOTestShortCircuitCompletedEventArgs)
+    
+    Partial Public Class DigitalIOTestShortCircuitCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub DigitalIORearmShortCircuitCompletedEventHandler(ByVal sender As Object, ByVal e As DigitalIORearmShortCircuitCompletedEventArgs)
+    
+    Partial Public Class DigitalIORearmShortCircuitCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub IOWatchdogInitAndStartCompletedEventHandler(ByVal sender As Object, ByVal e As IOWatchdogInitAndStartCompletedEventArgs)
+    
+    Partial Public Class IOWatchdogInitAndStartCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub IOWatchdogStopAndReleaseCompletedEventHandler(ByVal sender As Object, ByVal e As IOWatchdogStopAndReleaseCompletedEventArgs)
+    
+    Partial Public Class IOWatchdogStopAndReleaseCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub IOWatchdogGetStatusAndValueCompletedEventHandler(ByVal sender As Object, ByVal e As IOWatchdogGetStatusAndValueCompletedEventArgs)
+    
+    Partial Public Class IOWatchdogGetStatusAndValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFCommonSetInputsFilterCompletedEventHandler(ByVal sender As Object, ByVal e As MFCommonSetInputsFilterCompletedEventArgs)
+    
+    Partial Public Class MFCommonSetInputsFilterCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFCommonReferenceVoltageActivationCompletedEventHandler(ByVal sender As Object, ByVal e As MFCommonReferenceVoltageActivationCompletedEventArgs)
+    
+    Partial Public Class MFCommonReferenceVoltageActivationCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterGetNumberCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterGetNumberCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterGetNumberCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterInitCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterInitCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterInitCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterReleaseCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterReleaseCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterReleaseCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterSetFIFO0LevelCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterSetFIFO0LevelCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterSetFIFO0LevelCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterRead32BitValueCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterRead32BitValueCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterRead32BitValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterWrite32BitValueCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterWrite32BitValueCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterWrite32BitValueCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterClearCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterClearCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterClearCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterInitAndEnableCompareLogicCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterInitAndEnableCompareLogicCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterInitAndEnableCompareLogicCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterDisableAndReleaseCompareLogicCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterDisableAndReleaseCompareLogicCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterDisableAndReleaseCompareLogicCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterInitAndEnableLatchRegisterCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterInitAndEnableLatchRegisterCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterInitAndEnableLatchRegisterCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterDisableAndReleaseLatchRegisterCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterDisableAndReleaseLatchRegisterCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterDisableAndReleaseLatchRegisterCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterInitAndEnableIndexCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterInitAndEnableIndexCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterInitAndEnableIndexCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
+    Public Delegate Sub MFIncCounterDisableAndReleaseIndexCompletedEventHandler(ByVal sender As Object, ByVal e As MFIncCounterDisableAndReleaseIndexCompletedEventArgs)
+    
+    Partial Public Class MFIncCounterDisableAndReleaseIndexCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+        
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+        End Sub
+    End Class
+    
 End Namespace

@@ -2378,4 +2378,430 @@ namespace CyclicAcquisitionHWTriggerGate.MSXE170x_WebReference {
             return false;
         }
     }
+    
+    /// <summary>
+    /// The status every call answers with: the function's return code and the module's system
+    /// error number.
+    /// </summary>
+    [System.Xml.Serialization.SoapTypeAttribute(Namespace="http://tempuri.org/MSXE17xx.xsd")]
+    public struct DefaultResponse {
+        
+        public int iReturnValue;
+        
+        public int syserrno;
+    }
+    
+    public delegate void DigitalIOGetNumberCompletedEventHandler(object sender, DigitalIOGetNumberCompletedEventArgs e);
+    
+    public partial class DigitalIOGetNumberCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOGetNumberCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOInitPortConfigurationCompletedEventHandler(object sender, DigitalIOInitPortConfigurationCompletedEventArgs e);
+    
+    public partial class DigitalIOInitPortConfigurationCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOInitPortConfigurationCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOReadChannelValueCompletedEventHandler(object sender, DigitalIOReadChannelValueCompletedEventArgs e);
+    
+    public partial class DigitalIOReadChannelValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOReadChannelValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOReadAllChannelsValueCompletedEventHandler(object sender, DigitalIOReadAllChannelsValueCompletedEventArgs e);
+    
+    public partial class DigitalIOReadAllChannelsValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOReadAllChannelsValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOWriteChannelValueCompletedEventHandler(object sender, DigitalIOWriteChannelValueCompletedEventArgs e);
+    
+    public partial class DigitalIOWriteChannelValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOWriteChannelValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOWriteAllChannelsValueCompletedEventHandler(object sender, DigitalIOWriteAllChannelsValueCompletedEventArgs e);
+    
+    public partial class DigitalIOWriteAllChannelsValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOWriteAllChannelsValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOReleasePortConfigurationCompletedEventHandler(object sender, DigitalIOReleasePortConfigurationCompletedEventArgs e);
+    
+    public partial class DigitalIOReleasePortConfigurationCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOReleasePortConfigurationCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIOTestShortCircuitCompletedEventHandler(object sender, DigitalIOTestShortCircuitCompletedEventArgs e);
+    
+    public partial class DigitalIOTestShortCircuitCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIOTestShortCircuitCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void DigitalIORearmShortCircuitCompletedEventHandler(object sender, DigitalIORearmShortCircuitCompletedEventArgs e);
+    
+    public partial class DigitalIORearmShortCircuitCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal DigitalIORearmShortCircuitCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void IOWatchdogInitAndStartCompletedEventHandler(object sender, IOWatchdogInitAndStartCompletedEventArgs e);
+    
+    public partial class IOWatchdogInitAndStartCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal IOWatchdogInitAndStartCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void IOWatchdogStopAndReleaseCompletedEventHandler(object sender, IOWatchdogStopAndReleaseCompletedEventArgs e);
+    
+    public partial class IOWatchdogStopAndReleaseCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal IOWatchdogStopAndReleaseCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void IOWatchdogGetStatusAndValueCompletedEventHandler(object sender, IOWatchdogGetStatusAndValueCompletedEventArgs e);
+    
+    public partial class IOWatchdogGetStatusAndValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal IOWatchdogGetStatusAndValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFCommonGetSubModuleFunctionalityCompletedEventHandler(object sender, MFCommonGetSubModuleFunctionalityCompletedEventArgs e);
+    
+    public partial class MFCommonGetSubModuleFunctionalityCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFCommonGetSubModuleFunctionalityCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFCommonSetInputsFilterCompletedEventHandler(object sender, MFCommonSetInputsFilterCompletedEventArgs e);
+    
+    public partial class MFCommonSetInputsFilterCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFCommonSetInputsFilterCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFCommonReferenceVoltageActivationCompletedEventHandler(object sender, MFCommonReferenceVoltageActivationCompletedEventArgs e);
+    
+    public partial class MFCommonReferenceVoltageActivationCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFCommonReferenceVoltageActivationCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFCommonEnableDisableTriggerGateCompletedEventHandler(object sender, MFCommonEnableDisableTriggerGateCompletedEventArgs e);
+    
+    public partial class MFCommonEnableDisableTriggerGateCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFCommonEnableDisableTriggerGateCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFCommonSetFIFO0LevelCompletedEventHandler(object sender, MFCommonSetFIFO0LevelCompletedEventArgs e);
+    
+    public partial class MFCommonSetFIFO0LevelCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFCommonSetFIFO0LevelCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMGetNumberCompletedEventHandler(object sender, MFPWMGetNumberCompletedEventArgs e);
+    
+    public partial class MFPWMGetNumberCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMGetNumberCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMInitAndEnableCompletedEventHandler(object sender, MFPWMInitAndEnableCompletedEventArgs e);
+    
+    public partial class MFPWMInitAndEnableCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMInitAndEnableCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMSetNewTimingCompletedEventHandler(object sender, MFPWMSetNewTimingCompletedEventArgs e);
+    
+    public partial class MFPWMSetNewTimingCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMSetNewTimingCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMDisableCompletedEventHandler(object sender, MFPWMDisableCompletedEventArgs e);
+    
+    public partial class MFPWMDisableCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMDisableCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMDisableAndReleaseCompletedEventHandler(object sender, MFPWMDisableAndReleaseCompletedEventArgs e);
+    
+    public partial class MFPWMDisableAndReleaseCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMDisableAndReleaseCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMGetConfigurationCompletedEventHandler(object sender, MFPWMGetConfigurationCompletedEventArgs e);
+    
+    public partial class MFPWMGetConfigurationCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMGetConfigurationCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFPWMGetStateCompletedEventHandler(object sender, MFPWMGetStateCompletedEventArgs e);
+    
+    public partial class MFPWMGetStateCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFPWMGetStateCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterGetNumberCompletedEventHandler(object sender, MFIncCounterGetNumberCompletedEventArgs e);
+    
+    public partial class MFIncCounterGetNumberCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterGetNumberCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitCompletedEventHandler(object sender, MFIncCounterInitCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterReleaseCompletedEventHandler(object sender, MFIncCounterReleaseCompletedEventArgs e);
+    
+    public partial class MFIncCounterReleaseCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterReleaseCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterRead32BitValueCompletedEventHandler(object sender, MFIncCounterRead32BitValueCompletedEventArgs e);
+    
+    public partial class MFIncCounterRead32BitValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterRead32BitValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterWrite32BitValueCompletedEventHandler(object sender, MFIncCounterWrite32BitValueCompletedEventArgs e);
+    
+    public partial class MFIncCounterWrite32BitValueCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterWrite32BitValueCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterClearCompletedEventHandler(object sender, MFIncCounterClearCompletedEventArgs e);
+    
+    public partial class MFIncCounterClearCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterClearCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitAndEnableCompareLogicCompletedEventHandler(object sender, MFIncCounterInitAndEnableCompareLogicCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitAndEnableCompareLogicCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitAndEnableCompareLogicCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterDisableAndReleaseCompareLogicCompletedEventHandler(object sender, MFIncCounterDisableAndReleaseCompareLogicCompletedEventArgs e);
+    
+    public partial class MFIncCounterDisableAndReleaseCompareLogicCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterDisableAndReleaseCompareLogicCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitHardwareTriggerCompletedEventHandler(object sender, MFIncCounterInitHardwareTriggerCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitHardwareTriggerCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitHardwareTriggerCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterReleaseHardwareTriggerCompletedEventHandler(object sender, MFIncCounterReleaseHardwareTriggerCompletedEventArgs e);
+    
+    public partial class MFIncCounterReleaseHardwareTriggerCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterReleaseHardwareTriggerCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitIndexCompletedEventHandler(object sender, MFIncCounterInitIndexCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitIndexCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitIndexCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterReleaseIndexCompletedEventHandler(object sender, MFIncCounterReleaseIndexCompletedEventArgs e);
+    
+    public partial class MFIncCounterReleaseIndexCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterReleaseIndexCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitAndEnableLatchCompletedEventHandler(object sender, MFIncCounterInitAndEnableLatchCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitAndEnableLatchCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitAndEnableLatchCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterDisableAndReleaseLatchCompletedEventHandler(object sender, MFIncCounterDisableAndReleaseLatchCompletedEventArgs e);
+    
+    public partial class MFIncCounterDisableAndReleaseLatchCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterDisableAndReleaseLatchCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitAndEnableClearCompletedEventHandler(object sender, MFIncCounterInitAndEnableClearCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitAndEnableClearCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitAndEnableClearCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterDisableAndReleaseClearCompletedEventHandler(object sender, MFIncCounterDisableAndReleaseClearCompletedEventArgs e);
+    
+    public partial class MFIncCounterDisableAndReleaseClearCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterDisableAndReleaseClearCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitAndEnableLatchRegisterCompletedEventHandler(object sender, MFIncCounterInitAndEnableLatchRegisterCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitAndEnableLatchRegisterCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitAndEnableLatchRegisterCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterDisableAndReleaseLatchRegisterCompletedEventHandler(object sender, MFIncCounterDisableAndReleaseLatchRegisterCompletedEventArgs e);
+    
+    public partial class MFIncCounterDisableAndReleaseLatchRegisterCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterDisableAndReleaseLatchRegisterCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventHandler(object sender, MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitAndEnableFrequencyMeasurementCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventHandler(object sender, MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventArgs e);
+    
+    public partial class MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterDisableAndReleaseFrequencyMeasurementCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterInitAndEnableIndexCompletedEventHandler(object sender, MFIncCounterInitAndEnableIndexCompletedEventArgs e);
+    
+    public partial class MFIncCounterInitAndEnableIndexCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterInitAndEnableIndexCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
+    
+    public delegate void MFIncCounterDisableAndReleaseIndexCompletedEventHandler(object sender, MFIncCounterDisableAndReleaseIndexCompletedEventArgs e);
+    
+    public partial class MFIncCounterDisableAndReleaseIndexCompletedEventArgs : System.ComponentModel.AsyncCompletedEventArgs {
+        
+        internal MFIncCounterDisableAndReleaseIndexCompletedEventArgs(object[] results, System.Exception exception, bool cancelled, object userState) : 
+                base(exception, cancelled, userState) {
+        }
+    }
 }
