@@ -1,0 +1,101 @@
+using System;
+using System.Net;
+using System.Net.Sockets;
+using System.Threading;
+using CallaLor.ZenlaRix;
+using Xunit;
+
+namespace HWTriggerGateTests
+{
+	/// <summary>
+	/// The rules the acquisition job rests on, on a loopback socket pair: the module side writes,
+	/// the AsyncClientStream on the program side reads.
+	/// </summary>
+	public class AsyncClientStreamTests : IDisposable
+	{
+		private readonly TcpListener listener = new TcpListener(IPAddress.Loopback, 0);
+		private readonly Socket programSide = new Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp);
+		private readonly Socket moduleSide;
+
+		public AsyncClientStreamTests()
+		{
+			listener.Start();
+			programSide.Connect((IPEndPoint)listener.LocalEndpoint);
+			moduleSide = listener.AcceptSocket();
+		}
+
+		public void Dispose()
+		{
+			moduleSide.Close();
+			programSide.Close();
+			listener.Stop();
+		}
+
+		private static AsyncClientStream NewStream()
+		{
+			return new AsyncClientStream { SingleFramesSize = 20, NbrOfFrames = 2 };
+		}
+
+		private void SendInPieces(byte first, params int[] pieces)
+		{
+			foreach (int piece in pieces)
+			{
+				byte[] data = new byte[piece];
+				for (int i = 0; i < piece; i++) data[i] = first++;
+				moduleSide.Send(data);
+				Thread.Sleep(20);
+			}
+		}
+
+		private static void AssertBlock(byte first, byte[] block)
+		{
+			Assert.NotNull(block);
+			for (int i = 0; i < 40; i++) Assert.Equal((byte)(first + i), block[i]);
+		}
+
+		[Fact]
+		public void Start_JoinsPiecesAndReadDataHandsBlocksOutInOrder()
+		{
+			AsyncClientStream stream = NewStream();
+			Assert.True(stream.Start(programSide));
+			SendInPieces(0, 7, 13, 25, 35);
+			AssertBlock(0, stream.ReadData());
+			AssertBlock(40, stream.ReadData());
+			Assert.True(stream.Stoop());
+		}
+
+		[Fact]
+		public void StartViaCallback_DeliversAsStartDoes()
+		{
+			AsyncClientStream stream = NewStream();
+			Assert.True(stream.StartViaCallback(programSide));
+			SendInPieces(0, 3, 50, 27);
+			AssertBlock(0, stream.ReadData());
+			AssertBlock(40, stream.ReadData());
+			Assert.True(stream.Stoop());
+		}
+
+		[Fact]
+		public void Stoop_MakesWaitingReadDataReturnNull()
+		{
+			AsyncClientStream stream = NewStream();
+			Assert.True(stream.Start(programSide));
+			Thread stopper = new Thread(() => { Thread.Sleep(200); stream.Stoop(); });
+			stopper.Start();
+			Assert.Null(stream.ReadData());
+			stopper.Join();
+			Assert.False(stream.Stoop());
+		}
+
+		[Fact]
+		public void Start_RefusesWhileASizeIsZero()
+		{
+			AsyncClientStream noFrames = NewStream();
+			noFrames.NbrOfFrames = 0;
+			Assert.False(noFrames.Start(programSide));
+			AsyncClientStream noFrameSize = NewStream();
+			noFrameSize.SingleFramesSize = 0;
+			Assert.False(noFrameSize.Start(programSide));
+		}
+	}
+}
