@@ -6,7 +6,7 @@ data stream (port 8989) on 127.0.0.1, from a simulated module state and simulate
 encoder pulses, index marks, a digital trigger, a synchro trigger, input levels and shorted
 channels. The options below set those signals; their defaults let every program show its results.
 
-    python3 stubs/module_standin.py [--pulse-rate 10000] [--shorted 0,2] ...
+    python3 stubs/module_standin.py [--pulse-rate 2000] [--shorted 0,2] ...
 """
 import argparse
 import base64
@@ -427,8 +427,8 @@ def main():
     parser.add_argument("--soap-port", type=int, default=5555)
     parser.add_argument("--data-port", type=int, default=8989)
     parser.add_argument("--module-type", default="MSX-E1701 stand-in")
-    parser.add_argument("--pulse-rate", type=float, default=10000, help="encoder pulses per second")
-    parser.add_argument("--index-every", type=float, default=5000, help="encoder pulses between index marks")
+    parser.add_argument("--pulse-rate", type=float, default=2000, help="encoder pulses per second")
+    parser.add_argument("--index-every", type=float, default=2000, help="encoder pulses between index marks")
     parser.add_argument("--trigger-rate", type=float, default=5, help="digital trigger periods per second")
     parser.add_argument("--synchro-rate", type=float, default=1, help="synchro triggers per second, 0 for none")
     parser.add_argument("--inputs", type=lambda s: int(s, 0), default=0x5555, help="input levels, bit n is channel n")

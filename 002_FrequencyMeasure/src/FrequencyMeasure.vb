@@ -371,10 +371,10 @@ Public Class FrequencyMeasure
                 Exit Sub
             End If
 
-            ' The integer result is rounded from a Double. For example, 12345 gives Second 12 and
+            ' "\" is integer division. For example, 12345 gives Second 12 and
             ' Fraction 345, shown as ".012.345". Values above Int32.MaxValue throw here and land
             ' in the Catch, which resets the form to its pre-init state.
-            Second = Convert.ToInt32(ClockFrequency) / 1000
+            Second = Convert.ToInt32(ClockFrequency) \ 1000
             Fraction = Convert.ToInt32(ClockFrequency) Mod 1000
 
             Me.label3.Text = "Counter value: " + CounterValue.ToString + _

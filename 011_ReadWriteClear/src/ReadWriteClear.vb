@@ -333,7 +333,7 @@ Public Class ReadWriteClear
                 ' The stamp is split into thousands and a remainder below 1000, e.g. 12345 gives a
                 ' remainder of 345. Convert.ToInt32 throws above Int32.MaxValue, which lands in
                 ' the Catch below and stops polling.
-                TimeStamp_Sec = Convert.ToInt32(CounterTimeStamp) / 1000
+                TimeStamp_Sec = Convert.ToInt32(CounterTimeStamp) \ 1000
                 TimeStamp_Msec = Convert.ToInt32(CounterTimeStamp) Mod 1000
 
                 ' D3 pads each part to three digits, so a remainder of 7 shows as "007". The date

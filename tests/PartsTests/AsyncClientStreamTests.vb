@@ -2,7 +2,6 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 Imports CompareLogic.CallaLor.ZenlaRix
-Imports Xunit
 
 ''' <summary>
 ''' The rules the stream jobs rest on, on a loopback socket pair: the module side writes, the
