@@ -11,6 +11,7 @@ channels. The options below set those signals; their defaults let every program 
 import argparse
 import base64
 import http.server
+import select
 import socket
 import socketserver
 import struct
@@ -47,9 +48,9 @@ class Counter:
         self.fifo_level = 0           # records per transfer; nonzero puts latches into the FIFO
         self.records = []
         self.compare = None           # [value, mode, synchro]
-        self.frequency = None         # [interval, option, pulses, elapsed]
+        self.frequency = None         # [interval, option, elapsed]
         self.index = None             # [reference, operation, auto, counts]
-        self.latch = [None, None]     # [edge, count, gate, edges seen]
+        self.latch = [None, None]     # [edge (1 rising, 2 falling, 3 both), count, gate, edges seen]
 
     def reset(self, mode=0, option=0, initialised=False):
         self.__init__()
@@ -78,6 +79,12 @@ class Module:
 
     # ---- data stream -------------------------------------------------------------------
     def send(self, data):
+        # a client that has shut its side down gets nothing more: data after its FIN would reset it
+        readable = select.select(self.clients, [], [], 0)[0] if self.clients else []
+        for client in readable:
+            if not client.recv(1024):
+                self.clients.remove(client)
+                client.close()
         for client in list(self.clients):
             try:
                 client.sendall(data)
@@ -103,7 +110,7 @@ class Module:
                 del c.records[:c.fifo_level]
             self.send(block)
 
-    def latch(self, index, register, source):
+    def latch(self, index, source):
         counter = self.counters[index]
         if counter.fifo_level:
             self.record(index, source)
@@ -114,7 +121,7 @@ class Module:
     def synchro_trigger(self):
         for index, counter in enumerate(self.counters):
             if counter.latch[1] is not None:
-                self.latch(index, 1, 1)
+                self.latch(index, 1)
             if counter.frequency is not None and counter.frequency[1] == 1:
                 self.frequency_frame(index)
 
@@ -124,10 +131,10 @@ class Module:
             if latch is None or (counter.fifo_level and latch[2] and not self.gate):
                 continue
             edge, count = latch[0], max(latch[1], 1)
-            for _ in range({0: rising, 1: falling}.get(edge, rising + falling)):
+            for _ in range({1: rising, 2: falling}.get(edge, rising + falling)):
                 latch[3] += 1
                 if latch[3] % count == 0:
-                    self.latch(index, 0, 0)
+                    self.latch(index, 0)
 
     def frequency_frame(self, index):
         counter = self.counters[index]
@@ -148,9 +155,9 @@ class Module:
                 if counter.compare is not None:
                     target, mode, synchro = counter.compare
                     lo, hi = sorted((old, old + delta))
-                    hits = int(hi // target) - int(lo // target) if mode == 1 else int(lo < target <= hi)
-                    for _ in range(hits):
-                        self.frame(index, COMPARE, target)
+                    hits = range(int(lo // target) + 1, int(hi // target) + 1) if mode == 1 else [1] * (lo < target <= hi)
+                    for multiple in hits:
+                        self.frame(index, COMPARE, target * multiple)
                         if synchro:
                             self.synchro_trigger()
                 if counter.index is not None:
@@ -164,9 +171,9 @@ class Module:
                             counter.index = None
                             break
                 if counter.frequency is not None and counter.frequency[1] == 0:
-                    counter.frequency[3] += dt
-                    if counter.frequency[3] >= counter.frequency[0] * 1e-7:
-                        counter.frequency[3] = 0
+                    counter.frequency[2] += dt
+                    if counter.frequency[2] >= counter.frequency[0] * 1e-7:
+                        counter.frequency[2] = 0
                         self.frequency_frame(index)
             # digital trigger: a square wave of trigger_rate periods per second
             self.trigger_phase += dt * self.opts.trigger_rate * 2
@@ -244,7 +251,7 @@ class Module:
 
     def MFIncCounterInitAndEnableFrequencyMeasurement(self, index, interval, option, *_):
         check(1 <= interval <= 65535, 5)
-        self.counter(index).frequency = [interval, option, 0, 0.0]
+        self.counter(index).frequency = [interval, option, 0.0]
 
     def MFIncCounterDisableAndReleaseFrequencyMeasurement(self, index, *_):
         counter = self.counter(index)

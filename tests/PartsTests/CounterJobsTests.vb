@@ -99,7 +99,7 @@ Public Class CounterJobsTests
             Driver.WaitFor(Function() Driver.Enabled("button1"), "the form back at its first state")
             Assert.False(Driver.Enabled("button2"))
             Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("Function error", Driver.MessageBoxTexts(0))
+            Assert.Contains("MFIncCounterRead32BitValue Error", Driver.MessageBoxTexts(0))
         End Using
     End Sub
 End Class

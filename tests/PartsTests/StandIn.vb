@@ -69,7 +69,9 @@ Public Class FormDriver
     Private Sub CloseMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
             If Open IsNot Form AndAlso Open.Modal Then
-                MessageBoxTexts.Add(String.Join(" ", Open.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & Open.Text)
+                ' The box's message is held in a private field of its form.
+                Dim Message = Open.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(f) f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetValue(Open)))
+                MessageBoxTexts.Add(Open.Text & ": " & String.Join(" ", Message))
                 Open.Close()
             End If
         Next
