@@ -86,7 +86,7 @@ Public Class CyclicAcquisition
 
         ' The low word is split into a 3-digit millisecond part and a 3-digit remainder part. For
         ' example, 3250 gives ".003.250".
-        ulMilliseconds = (ulTimeStampLow / 1000)
+        ulMilliseconds = (ulTimeStampLow \ 1000)
         ulSubMilliseconds = ulTimeStampLow Mod 1000
 
         dtmTimeStamp = New DateTime(1970, 1, 1, 0, 0, 0, 0)
