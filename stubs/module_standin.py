@@ -306,6 +306,7 @@ class Module:
         return [("ulValue", value)]
 
     def DigitalIOTestShortCircuit(self, *_):
+        check(any(self.port_output), 4)
         for channel in self.shorted:
             if self.port_output[channel // 2] and self.outputs[channel]:
                 self.short_mask |= 1 << channel
