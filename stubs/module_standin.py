@@ -81,12 +81,10 @@ class Module:
     def send(self, data):
         # a client that has shut its side down gets nothing more: data after its FIN would reset it
         readable = select.select(self.clients, [], [], 0)[0] if self.clients else []
-        for client in readable:
-            if not client.recv(1024):
-                self.clients.remove(client)
-                client.close()
         for client in list(self.clients):
             try:
+                if client in readable and not client.recv(1024):
+                    raise ConnectionAbortedError
                 client.sendall(data)
             except OSError:
                 self.clients.remove(client)
