@@ -35,6 +35,12 @@ class ModuleError(Exception):
         self.syserrno = syserrno
 
 
+def time_stamp():
+    """The module's time stamp: microseconds in the second, seconds since 1970 (UTC)."""
+    now = time.time()
+    return int(now % 1 * 1e6), int(now)
+
+
 def check(condition, syserrno):
     if not condition:
         raise ModuleError(syserrno)
@@ -91,15 +97,12 @@ class Module:
                 client.close()
 
     def frame(self, counter, event, value):
-        now = time.time()
-        self.send(struct.pack("<5I", int(now % 1 * 1e6), int(now), counter, event, int(value) & 0xFFFFFFFF))
+        self.send(struct.pack("<5I", *time_stamp(), counter, event, int(value) & 0xFFFFFFFF))
 
     def record(self, index, source):
         """Latches a counter into its FIFO and sends a block once every armed counter has one."""
-        now = time.time()
         counter = self.counters[index]
-        counter.records.append(struct.pack("<5I", int(now % 1 * 1e6), int(now), index, source,
-                                           int(counter.value) & 0xFFFFFFFF))
+        counter.records.append(struct.pack("<5I", *time_stamp(), index, source, int(counter.value) & 0xFFFFFFFF))
         armed = [c for c in self.counters if c.fifo_level and any(c.latch)]
         while armed and all(len(c.records) >= c.fifo_level for c in armed):
             block = b""
@@ -234,9 +237,8 @@ class Module:
         self.counter(index).value = 0.0
 
     def MFIncCounterRead32BitValue(self, index):
-        value = int(self.counter(index).value)
-        now = time.time()
-        return [("ulValue", value), ("ulTimeStampLow", int(now % 1 * 1e6)), ("ulTimeStampHigh", int(now))]
+        low, high = time_stamp()
+        return [("ulValue", int(self.counter(index).value)), ("ulTimeStampLow", low), ("ulTimeStampHigh", high)]
 
     def MFIncCounterInitAndEnableCompareLogic(self, index, value, mode, synchro, *_):
         check(value >= 1, 5)
@@ -355,7 +357,7 @@ class Module:
     def call(self, name, values):
         """Runs one operation; returns its return value, syserrno and out values."""
         operation = getattr(self, name, None)
-        if operation is None or name.startswith("_") or not name[0].isupper():
+        if operation is None or not name[0].isupper():
             raise KeyError(name)
         with self.lock:
             try:

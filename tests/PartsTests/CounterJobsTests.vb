@@ -73,8 +73,7 @@ Public Class CounterJobsTests
             Assert.True(Driver.Enabled("button1"))
             Assert.False(Driver.Enabled("button2"))
             Assert.False(Driver.Find(Of Label)("label3").Visible)
-            Dim Value, Low, High As ULong
-            Assert.NotEqual(0, StandIn.Module170x().MFIncCounterRead32BitValue(0, Value, Low, High).iReturnValue)
+            Assert.NotEqual(0, StandIn.ReadCounter(0))
         End Using
     End Sub
 
@@ -86,8 +85,7 @@ Public Class CounterJobsTests
             FormDriver.Pump(100)
             Driver.Dispose()
             Assert.Empty(Driver.MessageBoxTexts)
-            Dim Value, Low, High As ULong
-            Assert.NotEqual(0, StandIn.Module170x().MFIncCounterRead32BitValue(0, Value, Low, High).iReturnValue)
+            Assert.NotEqual(0, StandIn.ReadCounter(0))
         End Using
     End Sub
 

@@ -26,11 +26,6 @@ Public Class CyclicAcquisitionTests
         Return Driver
     End Function
 
-    Private Shared Function Read(ByVal Counter As Integer, ByRef Value As ULong) As Integer
-        Dim Low, High As ULong
-        Return StandIn.Module170x().MFIncCounterRead32BitValue(CULng(Counter), Value, Low, High).iReturnValue
-    End Function
-
     Private Shared Function Records(ByVal Driver As FormDriver) As MatchCollection
         Return Regex.Matches(Driver.Text("TB_Values"), "Acquisition counter: (\d+) / Time stamp: \S+ \S+\.\d{3}\.\d{3} / counter: (\d) / source: (\d+) / value: (\d+)")
     End Function
@@ -55,9 +50,9 @@ Public Class CyclicAcquisitionTests
     Public Sub Initialise_StartsTheTickedCountersOnly()
         Using Device As New StandIn(), Driver = Initialised()
             Dim Value As ULong
-            Assert.Equal(0, Read(0, Value))
-            Assert.NotEqual(0, Read(1, Value))
-            Assert.Equal(0, Read(2, Value))
+            Assert.Equal(0, StandIn.ReadCounter(0, Value))
+            Assert.NotEqual(0, StandIn.ReadCounter(1, Value))
+            Assert.Equal(0, StandIn.ReadCounter(2, Value))
             Assert.True(Driver.Enabled("B_StartCounterAcquisition"))
         End Using
     End Sub
@@ -67,8 +62,8 @@ Public Class CyclicAcquisitionTests
         Using Device As New StandIn(), Driver = Initialised()
             Driver.Click("B_CounterReleaseInitialisation")
             Dim Value As ULong
-            Assert.NotEqual(0, Read(0, Value))
-            Assert.NotEqual(0, Read(2, Value))
+            Assert.NotEqual(0, StandIn.ReadCounter(0, Value))
+            Assert.NotEqual(0, StandIn.ReadCounter(2, Value))
             Assert.True(Driver.Enabled("B_CounterInitialisation"))
         End Using
     End Sub
@@ -79,7 +74,7 @@ Public Class CyclicAcquisitionTests
             Driver.SetText("TB_WriteValue", "3000000")
             Driver.Click("B_WriteCounter")
             Dim Value As ULong
-            Read(2, Value)
+            StandIn.ReadCounter(2, Value)
             Assert.InRange(Value, 3000000UL, 3100000UL)
         End Using
     End Sub
@@ -91,7 +86,7 @@ Public Class CyclicAcquisitionTests
             Driver.Click("B_WriteCounter")
             Driver.Click("B_ClearCounter")
             Dim Value As ULong
-            Read(0, Value)
+            StandIn.ReadCounter(0, Value)
             Assert.InRange(Value, 0UL, 100000UL)
         End Using
     End Sub
@@ -158,8 +153,8 @@ Public Class CyclicAcquisitionTests
             StartAcquisition(Driver, "2", "0")
             Driver.Dispose()
             Dim Value As ULong
-            Assert.NotEqual(0, Read(0, Value))
-            Assert.NotEqual(0, Read(2, Value))
+            Assert.NotEqual(0, StandIn.ReadCounter(0, Value))
+            Assert.NotEqual(0, StandIn.ReadCounter(2, Value))
         End Using
     End Sub
 End Class

@@ -39,6 +39,12 @@ Public NotInheritable Class StandIn
         Return Proxy
     End Function
 
+    ''' <summary>Reads a counter on the stand-in; returns the call's return code, nonzero for a counter not initialised.</summary>
+    Public Shared Function ReadCounter(ByVal Counter As Integer, Optional ByRef Value As ULong = 0) As Integer
+        Dim Low, High As ULong
+        Return Module170x().MFIncCounterRead32BitValue(CULng(Counter), Value, Low, High).iReturnValue
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Server.Kill()
         Server.WaitForExit()

@@ -81,7 +81,7 @@ Public Class StreamJobsTests
 
     <Theory, InlineData("001"), InlineData("002"), InlineData("004"), InlineData("010")>
     Public Sub Stop_ReleasesTheFunctionAndClosesTheStream(ByVal Part As String)
-        Using Device As New StandIn(), Driver = StartCounter(Part)
+        Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter(Part)
             StartFunction(Part, Driver, True)
             Dim Stream As Object = Driver.Form.GetType().GetField("Client", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Driver.Form)
             Driver.Click("button5")
@@ -97,8 +97,7 @@ Public Class StreamJobsTests
         Using Device As New StandIn()
             Dim Driver = StartedFunction(Part)
             Driver.Dispose()
-            Dim Value, Low, High As ULong
-            Assert.NotEqual(0, StandIn.Module170x().MFIncCounterRead32BitValue(0, Value, Low, High).iReturnValue)
+            Assert.NotEqual(0, StandIn.ReadCounter(0))
         End Using
     End Sub
 
@@ -108,7 +107,7 @@ Public Class StreamJobsTests
     ''' </summary>
     <Theory, InlineData("001"), InlineData("002"), InlineData("004"), InlineData("010")>
     Public Sub AnotherEventType_IsNotShown(ByVal Part As String)
-        Using Device As New StandIn("--synchro-rate", "0", "--index-every", If(Part = "004", "1e12", "200")), Driver = StartCounter(Part)
+        Using Device As New StandIn("--synchro-rate", "0", "--index-every", If(Part = "004", "1e12", "200")), Driver = CounterJobsTests.StartCounter(Part)
             StartFunction(Part, Driver, True)
             Dim Proxy = StandIn.Module170x()
             Dim SysErrNo As Integer
@@ -122,8 +121,4 @@ Public Class StreamJobsTests
             Assert.Equal("", Driver.Text("label11"))
         End Using
     End Sub
-
-    Private Shared Function StartCounter(ByVal Part As String) As FormDriver
-        Return CounterJobsTests.StartCounter(Part)
-    End Function
 End Class
