@@ -19,6 +19,7 @@ import threading
 import time
 import xml.etree.ElementTree as ET
 
+HOST, SOAP_PORT, DATA_PORT = "127.0.0.1", 5555, 8989   # the programs fix both ports
 SOAP_ENV = "http://schemas.xmlsoap.org/soap/envelope/"
 STEP = 0.01                                   # seconds of simulated time per step
 TIME_BASES = {0: 1e-6, 1: 1e-3, 2: 1.0}       # time base codes: us, ms, s
@@ -418,10 +419,10 @@ class SoapServer(socketserver.ThreadingMixIn, http.server.HTTPServer):
     allow_reuse_address = True
 
 
-def serve_stream(module, host, port):
+def serve_stream(module):
     server = socket.socket()
     server.setsockopt(socket.SOL_SOCKET, socket.SO_REUSEADDR, 1)
-    server.bind((host, port))
+    server.bind((HOST, DATA_PORT))
     server.listen(8)
     while True:
         client, _ = server.accept()
@@ -431,10 +432,7 @@ def serve_stream(module, host, port):
 
 def main():
     parser = argparse.ArgumentParser(description=__doc__.splitlines()[0])
-    parser.add_argument("--host", default="127.0.0.1")
-    parser.add_argument("--soap-port", type=int, default=5555)
-    parser.add_argument("--data-port", type=int, default=8989)
-    parser.add_argument("--module-type", default="MSX-E1701 stand-in")
+    parser.add_argument("--module-type", default="counter module stand-in")
     parser.add_argument("--pulse-rate", type=float, default=2000, help="encoder pulses per second")
     parser.add_argument("--index-every", type=float, default=2000, help="encoder pulses between index marks")
     parser.add_argument("--trigger-rate", type=float, default=5, help="digital trigger periods per second")
@@ -445,10 +443,10 @@ def main():
     opts = parser.parse_args()
     module = Module(opts)
     SoapHandler.module = module
-    soap = SoapServer((opts.host, opts.soap_port), SoapHandler)
-    threading.Thread(target=serve_stream, args=(module, opts.host, opts.data_port), daemon=True).start()
+    soap = SoapServer((HOST, SOAP_PORT), SoapHandler)
+    threading.Thread(target=serve_stream, args=(module,), daemon=True).start()
     threading.Thread(target=module.run, daemon=True).start()
-    print("module stand-in on %s: SOAP %d, data %d" % (opts.host, opts.soap_port, opts.data_port), flush=True)
+    print("module stand-in on %s: SOAP %d, data %d" % (HOST, SOAP_PORT, DATA_PORT), flush=True)
     soap.serve_forever()
 
 

@@ -59,7 +59,7 @@ namespace HWTriggerGateTests
 			using (new StandIn())
 			using (FormDriver driver = Connected())
 			{
-				Assert.StartsWith("MSX-E1701 stand-in", driver.Text("MSXEInfoLabel"));
+				Assert.StartsWith("counter module stand-in", driver.Text("MSXEInfoLabel"));
 				Assert.True(driver.Find<Button>("counterInitialisationButton").Enabled);
 			}
 		}

@@ -41,7 +41,7 @@ Public Class CyclicAcquisitionTests
     <Fact>
     Public Sub Connect_ShowsTheModuleTypeAndOffersTheCounters()
         Using Device As New StandIn(), Driver = Connected()
-            Assert.StartsWith("MSX-E1701 stand-in", Driver.Text("L_MSXEInfo"))
+            Assert.StartsWith("counter module stand-in", Driver.Text("L_MSXEInfo"))
             Assert.True(Driver.Enabled("B_CounterInitialisation"))
         End Using
     End Sub
