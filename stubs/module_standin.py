@@ -42,6 +42,11 @@ def time_stamp():
     return int(now % 1 * 1e6), int(now)
 
 
+def stream_entry(counter, event, value):
+    """One event frame or acquisition record of the data stream: time stamp, counter, event, value."""
+    return struct.pack("<5I", *time_stamp(), counter, event, int(value) & 0xFFFFFFFF)
+
+
 def check(condition, syserrno):
     if not condition:
         raise ModuleError(syserrno)
@@ -98,12 +103,12 @@ class Module:
                 client.close()
 
     def frame(self, counter, event, value):
-        self.send(struct.pack("<5I", *time_stamp(), counter, event, int(value) & 0xFFFFFFFF))
+        self.send(stream_entry(counter, event, value))
 
     def record(self, index, source):
         """Latches a counter into its FIFO and sends a block once every armed counter has one."""
         counter = self.counters[index]
-        counter.records.append(struct.pack("<5I", *time_stamp(), index, source, int(counter.value) & 0xFFFFFFFF))
+        counter.records.append(stream_entry(index, source, counter.value))
         armed = [c for c in self.counters if c.fifo_level and any(c.latch)]
         while armed and all(len(c.records) >= c.fifo_level for c in armed):
             block = b""
