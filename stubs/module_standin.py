@@ -269,6 +269,7 @@ class Module:
 
     def MFIncCounterDisableAndReleaseIndex(self, index, *_):
         counter = self.counter(index)
+        check(counter.index is not None, 3)
         counter.index = None
 
     def MFIncCounterInitAndEnableLatchRegister(self, index, register, edge, count, gate, *_):

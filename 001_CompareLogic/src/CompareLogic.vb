@@ -289,6 +289,8 @@ Public Class CompareLogic
         ' button2 is enabled only while the counter is initialised, so the call from FormClosed
         ' does nothing when no counter is running.
         If (button2.Enabled) Then
+            ' A running function and its data stream are stopped before the counter is released.
+            button5_Click(sender, e)
 
             Dim ReturnCode As Integer
             Dim ReturnValue As Integer
@@ -397,7 +399,7 @@ Public Class CompareLogic
                         ' until ReadData returns Nothing, which needs the socket closed in
                         ' button5_Click.
                         Thrd.Priority = ThreadPriority.Lowest
-                        Thrd.Start()
+                        Thrd.Start(Client)
 
                         groupBox5.Enabled = False
 
@@ -671,6 +673,7 @@ Public Class CompareLogic
                 groupBox4.Enabled = True
 
                 timer1.Enabled = False
+                button5_Click(sender, e)
 
                 label3.Visible = False
 
@@ -703,6 +706,7 @@ Public Class CompareLogic
             groupBox4.Enabled = True
 
             timer1.Enabled = False
+            button5_Click(sender, e)
 
             label3.Visible = False
 
@@ -730,9 +734,10 @@ Public Class CompareLogic
     End Sub
 
     ''' <summary>
-    ''' Runs on its own thread and reads fixed 20-byte frames until ReadData returns Nothing.
+    ''' Runs on its own thread and reads fixed 20-byte frames from the stream it was started with
+    ''' until ReadData returns Nothing.
     ''' </summary>
-    Private Sub ClientThreadFct()
+    Private Sub ClientThreadFct(ByVal Client As CallaLor.ZenlaRix.AsyncClientStream)
 
         Dim sec As Integer
         Dim milli As Integer

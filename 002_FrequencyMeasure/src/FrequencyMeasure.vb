@@ -8,6 +8,8 @@ Public Class FrequencyMeasure
     Private Client As CallaLor.ZenlaRix.AsyncClientStream = Nothing
 
     Private DisplayText As String
+    ' The timing interval of the running measurement, as it read at start.
+    Private FrequencyTimingInterval As UInt64 = 0
 
     ''' <summary>
     ''' FrequencyMeasureOccur and DisplayText are written by ClientThreadFct and read by
@@ -207,6 +209,8 @@ Public Class FrequencyMeasure
         ' Same guard as button5: the counter is released only when it was initialised, so the call
         ' from FormClosed is harmless otherwise.
         If Me.button2.Enabled Then
+            ' A running function and its data stream are stopped before the counter is released.
+            Me.button5_Click(sender, e)
             ' Calling Web service and handling exception by a try block
             Try
                 ReturnCode = MSXE170x.MFIncCounterRelease(Convert.ToUInt64(CounterIndex), 0)
@@ -361,6 +365,7 @@ Public Class FrequencyMeasure
                 ' dispatching timer ticks, so a running timer would stack one error box per 250 ms
                 ' tick.
                 Me.timer1.Enabled = False
+                Me.button5_Click(sender, e)
                 Me.label3.Visible = False
                 Me.textBox1.Enabled = False
                 Me.button4.Enabled = False
@@ -389,6 +394,7 @@ Public Class FrequencyMeasure
             ' The timer is stopped before the message box here too, so ticks cannot stack further
             ' error boxes while it is open.
             Me.timer1.Enabled = False
+            Me.button5_Click(sender, e)
             Me.label3.Visible = False
             Me.textBox1.Enabled = False
             Me.button4.Enabled = False
@@ -404,7 +410,6 @@ Public Class FrequencyMeasure
     Handles button4.Click
 
         Dim CounterIndex As UInt64 = 0
-        Dim FrequencyTimingInterval As UInt64 = 0
         Dim ReturnCode As Integer = 0
         Dim ReturnCounterValue As Integer = 0
         Dim SelectedChannelList As UInt64 = 0
@@ -412,8 +417,8 @@ Public Class FrequencyMeasure
         CounterIndex = Convert.ToUInt64(Me.comboBox1.SelectedIndex)
 
         If Not (Me.textBox2.Text = "") Then
-            ' The interval must be between 1 and 65535. The Try below does not cover this parse.
-            If (Convert.ToInt64(Me.textBox2.Text.ToString) >= 1) And (Convert.ToInt64(Me.textBox2.Text.ToString) <= 65535) Then
+            ' The interval must be a whole number between 1 and 65535.
+            If UInt64.TryParse(Me.textBox2.Text, FrequencyTimingInterval) AndAlso (FrequencyTimingInterval >= 1) And (FrequencyTimingInterval <= 65535) Then
                 FrequencyTimingInterval = Convert.ToUInt64(Me.textBox2.Text.ToString)
                 Try
                     Client = New CallaLor.ZenlaRix.AsyncClientStream
@@ -427,8 +432,9 @@ Public Class FrequencyMeasure
                     ' 5555.
                     SocketClient.Connect(Me.TB_IPAddress_0.Text + "." + Me.TB_IPAddress_1.Text + "." + Me.TB_IPAddress_2.Text + "." + Me.TB_IPAddress_3.Text, 8989)
                     ' Cleared before the new run, so a flag left from an earlier run cannot stop
-                    ' this one at once.
+                    ' this one at once or keep it running.
                     FrequencyMeasureOccur = False
+                    FrequencyMeasureMode = False
 
                     If Me.CheckBoxFreqMeasMode.Checked Then
                         ' The channel list stays 0 unless the synchro trigger box is checked.
@@ -439,6 +445,8 @@ Public Class FrequencyMeasure
                     ReturnCode = MSXE170x.MFIncCounterInitAndEnableFrequencyMeasurement(CounterIndex, FrequencyTimingInterval, SelectedChannelList, 0, ReturnCounterValue)
                     If ReturnCode <> 0 Then
                         MessageBox.Show("MFIncCounterInitAndEnableFrequencyMeasurement Error : " & ReturnCode.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                        ' Closes the data socket; nothing was started, so nothing is released.
+                        Me.button5_Click(Nothing, Nothing)
                         Exit Sub
                     End If
 
@@ -460,7 +468,7 @@ Public Class FrequencyMeasure
                     DisplayText = ""
                     ' The thread runs at the lowest priority.
                     ClientThread.Priority = Threading.ThreadPriority.Lowest
-                    ClientThread.Start()
+                    ClientThread.Start(Client)
 
                 Catch ex As Exception
                     MessageBox.Show("MFIncCounterInitAndEnableFrequencyMeasurement Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -546,7 +554,9 @@ Public Class FrequencyMeasure
 
     End Sub
 
-    Private Sub ClientThreadFct()
+    ' Reads the stream it was started with, so a stop or restart that replaces Client does not
+    ' reach it.
+    Private Sub ClientThreadFct(ByVal Client As CallaLor.ZenlaRix.AsyncClientStream)
 
         While (True)
             ' Client reads and displays the binary data sent by the server
@@ -584,12 +594,12 @@ Public Class FrequencyMeasure
                     Second = TimeStampSubSeconds \ 1000
                     Fraction = TimeStampSubSeconds Mod 1000
 
-                    ' This works out to CounterValue × 10,000,000 / interval, using textBox2 as it
-                    ' reads now, not as it read at start. For example, interval 10 and
+                    ' This works out to CounterValue × 10,000,000 / interval, using the interval as
+                    ' it read at start. For example, interval 10 and
                     ' CounterValue 3 give 1000 / 3 / 1e9, which inverts to 3000000.000Hz. A
                     ' CounterValue of 0 makes the inner division Infinity, so 0.000Hz is shown
                     ' instead of an exception.
-                    FrequencyHz = 1 / (Convert.ToUInt64(Me.textBox2.Text.ToString * 100) / CounterValue / 1000000000)
+                    FrequencyHz = 1 / (FrequencyTimingInterval * 100UL / CounterValue / 1000000000)
                     Me.DisplayText = "Freq. meas. on counter " + CounterIndex.ToString + " : " + CounterValue.ToString + ", " + _
                         FrequencyHz.ToString("F3") + "Hz, time stamp: " + ConvertFromTime_T(TimeStampSeconds).ToString + "." + Second.ToString("D3") + "." + Fraction.ToString("D3")
 

@@ -22,7 +22,8 @@ Public Class CounterIndex
     'Socket client and data received
     Dim SocketClient As Socket = Nothing
     ''' <summary>
-    ''' Client and DisplayText are shared between the UI thread and the index worker thread.
+    ''' DisplayText is shared between the UI thread and the index worker thread, which is handed
+    ''' the Client it reads when it starts.
     ''' </summary>
     Dim Client As AsyncClientStream = Nothing
     Dim DisplayText As String
@@ -305,6 +306,8 @@ Public Class CounterIndex
         ' FormClosed calls this handler directly, so the Enabled check limits the release to the
         ' case where a counter is initialised.
         If button2.Enabled = True Then
+            ' A running function and its data stream are stopped before the counter is released.
+            button5_Click(sender, e)
 
             '*** Release IP Core
             '*******************
@@ -474,6 +477,7 @@ Public Class CounterIndex
                 ' The timer is disabled before the modal MessageBox so that further ticks cannot
                 ' stack more error dialogs.
                 timer1.Enabled = False
+                button5_Click(sender, e)
                 label3.Visible = False
                 textBox1.Enabled = False
                 button4.Enabled = False
@@ -509,6 +513,7 @@ Public Class CounterIndex
             button1.Enabled = True
             groupBox4.Enabled = True
             timer1.Enabled = False
+            button5_Click(sender, e)
             label3.Visible = False
             textBox1.Enabled = False
             button4.Enabled = False
@@ -626,7 +631,7 @@ Public Class CounterIndex
             ' The worker only parses frames and sets DisplayText, so it runs at the lowest
             ' priority.
             m_Thread.Priority = System.Threading.ThreadPriority.Lowest
-            m_Thread.Start()
+            m_Thread.Start(Client)
 
             ' The index settings are locked while the index and socket are active.
             groupBox5.Enabled = False
@@ -640,6 +645,10 @@ Public Class CounterIndex
         Catch ex As Exception
 
             MessageBox.Show("MFIncCounterInitAndEnableIndex Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ' Client is made only once the index is enabled; then the index is released with the
+            ' data socket.
+            button5.Enabled = Not IsNothing(Client)
+            button5_Click(sender, e)
             Exit Sub
 
         End Try
@@ -668,8 +677,8 @@ Public Class CounterIndex
 
             '******** Close socket connection
             Try
-                ' Shutdown comes before Close. Any exception from either call is shown, and
-                ' release of the index still follows.
+                ' Shutdown comes before Close. Any exception from either call is shown, the
+                ' socket is closed all the same, and release of the index still follows.
                 SocketClient.Shutdown(SocketShutdown.Both)
                 SocketClient.Close()
                 SocketClient = Nothing
@@ -677,6 +686,8 @@ Public Class CounterIndex
             Catch ex As Exception
 
                 MessageBox.Show("Socket close connection exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                SocketClient.Close()
+                SocketClient = Nothing
 
             End Try
         End If
@@ -722,7 +733,9 @@ Public Class CounterIndex
 
     End Sub
 
-    Private Sub ClientThreadFct()
+    ' Reads the stream it was started with, so a stop or restart that replaces Client does not
+    ' reach it.
+    Private Sub ClientThreadFct(ByVal Client As AsyncClientStream)
 
         Dim ReceivedData As Byte()
 

@@ -225,6 +225,8 @@ Public Class LatchRegister
         ' FormClosed also calls this handler. The Enabled check limits the release to a counter
         ' that was actually started.
         If (Me.button2.Enabled = True) Then
+            ' A running function and its data stream are stopped before the counter is released.
+            Me.button5_Click(sender, e)
             Try
                 RetVal = MSXE170x.MFIncCounterRelease((CType(CounterIndex, ULong)), RetCode)
                 If (RetVal <> 0) Then
@@ -349,6 +351,7 @@ Public Class LatchRegister
                 ' The timer is disabled before the modal MessageBox. The box keeps pumping
                 ' messages, and further ticks would otherwise open more boxes.
                 Me.timer1.Enabled = False
+                Me.button5_Click(sender, e)
                 Me.label3.Visible = False
                 Me.textBox1.Enabled = False
                 Me.button4.Enabled = False
@@ -370,6 +373,7 @@ Public Class LatchRegister
             Me.button1.Enabled = True
             Me.groupBox4.Enabled = True
             Me.timer1.Enabled = False
+            Me.button5_Click(sender, e)
             Me.label3.Visible = False
             Me.textBox1.Enabled = False
             Me.button4.Enabled = False
@@ -402,8 +406,8 @@ Public Class LatchRegister
 
         ' check latch register trigger count
         If (Me.textBox2.Text <> "") Then
-            ' The trigger count must be in 1..65535.
-            If (Convert.ToInt64(Me.textBox2.Text.ToString) >= 1 And Convert.ToInt64(Me.textBox2.Text.ToString) <= 65535) Then
+            ' The trigger count must be a whole number in 1..65535.
+            If (UInt64.TryParse(Me.textBox2.Text, LatchTriggerCount) AndAlso LatchTriggerCount >= 1 And LatchTriggerCount <= 65535) Then
                 LatchTriggerCount = Convert.ToUInt64(Me.textBox2.Text.ToString)
             Else
                 MessageBox.Show("The latch register trigger count must be comprised between 1 and 65535.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -416,8 +420,8 @@ Public Class LatchRegister
 
         ' check latch register trigger filter
         If (Me.textBox3.Text <> "") Then
-            ' The filter time must be in 0..65535.
-            If (Convert.ToInt64(Me.textBox3.Text.ToString) >= 0 And Convert.ToInt64(Me.textBox3.Text.ToString) <= 65535) Then
+            ' The filter time must be a whole number in 0..65535.
+            If (UInt64.TryParse(Me.textBox3.Text, LatchFilter) AndAlso LatchFilter <= 65535) Then
                 LatchFilter = Convert.ToUInt64(Me.textBox3.Text.ToString)
             Else
                 MessageBox.Show("The latch register trigger filter time must be comprised between 0 and 65535.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -476,7 +480,7 @@ Public Class LatchRegister
                 ' The reader thread runs at the lowest priority so it does not starve the UI
                 ' thread.
                 ClientThread.Priority = ThreadPriority.Lowest
-                ClientThread.Start()
+                ClientThread.Start(Client)
 
                 Me.groupBox5.Enabled = False
                 Me.button4.Enabled = False
@@ -548,8 +552,8 @@ Public Class LatchRegister
         Me.label11.Text = DisplayText
     End Sub
 
-    'latch register thread
-    Private Sub ClientThreadFct()
+    'latch register thread; it reads the stream it was started with, as Client may be replaced
+    Private Sub ClientThreadFct(ByVal Client As CallaLor.ZenlaRix.AsyncClientStream)
 
         While (True)
 

@@ -101,6 +101,74 @@ Public Class StreamJobsTests
         End Using
     End Sub
 
+    Private Shared Function Field(ByVal Driver As FormDriver, ByVal Name As String) As Object
+        Return Driver.Form.GetType().GetField(Name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Driver.Form)
+    End Function
+
+    ''' <summary>Releasing the counter, or a poll that finds it gone, first stops the function and closes its stream.</summary>
+    <Theory, InlineData("001", False), InlineData("002", False), InlineData("004", False), InlineData("010", False),
+        InlineData("001", True), InlineData("002", True), InlineData("004", True), InlineData("010", True)>
+    Public Sub LosingTheCounter_StopsTheFunctionAndClosesTheStream(ByVal Part As String, ByVal BehindTheFormsBack As Boolean)
+        Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter(Part)
+            StartFunction(Part, Driver, True)
+            Dim Stream As Object = Field(Driver, "Client")
+            If BehindTheFormsBack Then
+                Dim SysErrNo As Integer
+                StandIn.Module170x().MFIncCounterRelease(0, SysErrNo)
+                Driver.WaitFor(Function() Driver.Enabled("button1"), "the poll to find the counter gone")
+            Else
+                Driver.Click("button2")
+            End If
+            Assert.Null(Field(Driver, "Client"))
+            Assert.False(Stream.Stoop(), "the stream was still running")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FrequencyMeasurement_ARefusedStartClosesTheDataSocket()
+        Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter("002")
+            Dim SysErrNo As Integer
+            StandIn.Module170x().MFIncCounterRelease(0, SysErrNo)
+            Driver.SetText("textBox2", "100")
+            Driver.Click("button4")
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
+            Assert.Contains("MFIncCounterInitAndEnableFrequencyMeasurement Error", Driver.MessageBoxTexts(0))
+            Assert.Null(Field(Driver, "SocketClient"))
+        End Using
+    End Sub
+
+    ''' <summary>The index is enabled, then the data port refuses the connection: the index is released again.</summary>
+    <Fact>
+    Public Sub Index_AFailedDataConnectionReleasesTheIndex()
+        Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter("004")
+            Driver.SetText("TB_IPAddress_3", "2")
+            StartFunction("004", Driver, False)
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
+            Assert.Contains("MFIncCounterInitAndEnableIndex Exception occur", Driver.MessageBoxTexts(0))
+            Dim SysErrNo As Integer
+            Assert.NotEqual(0, StandIn.Module170x().MFIncCounterDisableAndReleaseIndex(0, SysErrNo))
+            Assert.True(Driver.Enabled("button4"))
+        End Using
+    End Sub
+
+    <Theory, InlineData("002", "textBox2", "x", "The frequency timing interval"), InlineData("010", "textBox2", "1e3", "The latch register trigger count"),
+        InlineData("010", "textBox3", "x", "The latch register trigger filter time")>
+    Public Sub ANumberBoxWithText_ShowsTheRangeMessage(ByVal Part As String, ByVal Box As String, ByVal Text As String, ByVal Message As String)
+        Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter(Part)
+            If Part = "010" Then
+                Driver.Choose("comboBox6", 0)
+                Driver.Choose("comboBox9", 0)
+                Driver.SetText("textBox3", "10")
+            End If
+            Driver.SetText("textBox2", "2")
+            Driver.SetText(Box, Text)
+            Driver.Click("button4")
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the message")
+            Assert.Contains(Message, Driver.MessageBoxTexts(0))
+            Assert.False(Driver.Enabled("button5"))
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Each form shows only its own event type: with its function armed but silent, the frames of
     ''' another function on counter 1 reach its stream and are not shown.

@@ -71,7 +71,9 @@ Public Class AsyncClientStream
             Return bStreamDataBuffer(WriteStreamIndex)
         End If
 
-        ' Buffer overflow
+        ' Buffer overflow: reception stops, and so does ReadData once woken.
+        Initialised = False
+        receiveDone.Set()
         MessageBox.Show("Sample buffer overflow", "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Return Nothing
     End Function
@@ -175,7 +177,15 @@ Public Class AsyncClientStream
 
         ' After a stop, no further receive is posted.
         If (asyn.IsCompleted And Initialised) Then
-            receivedByte = sClient.EndReceive(asyn)
+            Try
+                receivedByte = sClient.EndReceive(asyn)
+            Catch excp As Exception
+                ' A failed receive stops the sample, as in ClientThreadFct.
+                Initialised = False
+                receiveDone.Set()
+                MessageBox.Show("Socket reception exception occur : " + excp.Message, "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                Return
+            End Try
             If receivedByte <= 0 Then
                 MessageBox.Show("MSX-E module have close the socket connection." & vbLf & "This stop the sample", "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Initialised = False
