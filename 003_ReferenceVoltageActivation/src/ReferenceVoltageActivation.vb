@@ -63,18 +63,18 @@ Public Class ReferenceVoltageActivation
     ' This method activate the reference voltage 
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
 
-        Dim MFCommon As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0
+        Dim MFCommon As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0, Octet As UInt64 = 0
 
         ' IP address verification ...
         If (TB_IPAddress_0.Text.ToString() = "" Or TB_IPAddress_1.Text.ToString() = "" Or TB_IPAddress_2.Text.ToString() = "" Or TB_IPAddress_3.Text.ToString() = "") Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
-            ' Each octet is parsed in base 10, and only values below 256 pass. With MaxLength 3, a
-            ' value such as 300 lands on the part 1 message.
-            If (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) < 256) Then
-                If (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) < 256) Then
-                    If (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) < 256) Then
-                        If (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) < 256) Then
+            ' Each octet must be decimal digits below 256. With MaxLength 3, a value such as 300
+            ' or a letter lands on that part's message.
+            If (UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
+                If (UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
+                    If (UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
+                        If (UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
 
                             MSXECommon.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
                             ' Both proxies point at the same host and port, but only MSXE170x is
@@ -127,16 +127,16 @@ Public Class ReferenceVoltageActivation
     ' This method deactivate the reference voltage 
     Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
 
-        Dim MFCommon As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0
+        Dim MFCommon As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0, Octet As UInt64 = 0
 
         ' IP address verification ...
         If (TB_IPAddress_0.Text.ToString() = "" Or TB_IPAddress_1.Text.ToString() = "" Or TB_IPAddress_2.Text.ToString() = "" Or TB_IPAddress_3.Text.ToString() = "") Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Else
-            If (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) < 256) Then
-                If (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) < 256) Then
-                    If (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) < 256) Then
-                        If (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) >= 0 And Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) < 256) Then
+            If (UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
+                If (UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
+                    If (UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
+                        If (UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
 
                             MSXECommon.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
                             MSXE170x.Url = MSXECommon.Url

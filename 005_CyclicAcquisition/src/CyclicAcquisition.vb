@@ -209,6 +209,7 @@ Public Class CyclicAcquisition
         ' ************************************************************************
         Dim bBuffer(200) As Byte
         Dim ascii As New System.Text.ASCIIEncoding()
+        Dim Octet As UInt64
 
         ' Try to connect to the MSX-E 170x
         If (TB_IPAddress_0.Text.ToString = "") Or (TB_IPAddress_1.Text.ToString = "") Or (TB_IPAddress_2.Text.ToString = "") Or (TB_IPAddress_3.Text.ToString = "") Then
@@ -217,19 +218,19 @@ Public Class CyclicAcquisition
         End If
 
         ' Test the parameter for IP address which is a byte.
-        If Not (Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) < 256) Then
+        If Not (UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
             MessageBox.Show("The IP address (part 1) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
-        If Not (Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) < 256) Then
+        If Not (UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
             MessageBox.Show("The IP address (part 2) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
-        If Not (Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) < 256) Then
+        If Not (UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
             MessageBox.Show("The IP address (part 3) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
-        If Not (Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) >= 0 And Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) < 256) Then
+        If Not (UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256) Then
             MessageBox.Show("The IP address (part 4) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Return
         End If
@@ -294,10 +295,9 @@ Public Class CyclicAcquisition
 
                         ' Validating if the counter previously initialized exist.
                         If (Counters > 0) Then
-                            ' Rolls back every lower index whose checkbox is enabled, checked or
-                            ' not, while the configuration group is still enabled.
+                            ' Rolls back every lower index whose checkbox is checked.
                             For iIndex = 0 To i - 1
-                                If (CounterList(iIndex).Enabled) Then
+                                If (CounterList(iIndex).Checked) Then
                                     MSXE170x.MFIncCounterRelease(iIndex, Status)
                                 End If
                             Next
@@ -392,6 +392,12 @@ Public Class CyclicAcquisition
         Dim i As Integer
         Dim iErr As Integer = 0
         Dim Status As Integer = 0
+        Dim Value As UInt32
+
+        If Not UInt32.TryParse(TB_WriteValue.Text, Value) Then
+            MessageBox.Show("The counter value to write must be comprised between 0 and 4294967295.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return
+        End If
 
         ' *** MSXE170x.MFIncCounterWrite32BitValue :
         ' Initializes the specified Counter. Ensure that there is a complete set of pulse inputs expected between the two reference marks, 
@@ -399,9 +405,7 @@ Public Class CyclicAcquisition
         ' reference marks set the machine. Write a new 32Bit value to the Counter.
         For i = 0 To 3
             If (CounterList(i).Checked) Then
-                ' The text is converted once for each checked counter. Text that is not a UInt32
-                ' throws, and nothing here catches it.
-                iErr = MSXE170x.MFIncCounterWrite32BitValue(i, Convert.ToUInt32(TB_WriteValue.Text), Status)
+                iErr = MSXE170x.MFIncCounterWrite32BitValue(i, Value, Status)
 
                 ' On error display a message.
                 If (iErr) Then
@@ -422,9 +426,9 @@ Public Class CyclicAcquisition
         Dim lTransferNbr As Long
         Dim lSequenceNbr As Long
 
-        ' *** Get the parameters
-        lTransferNbr = Convert.ToUInt32(TB_TransferNbr.Text)
-        lSequenceNbr = Convert.ToUInt32(TB_SequenceNbr.Text)
+        ' *** Get the parameters; text that is no UInt32 leaves 0, which the test below refuses.
+        UInt32.TryParse(TB_TransferNbr.Text, lTransferNbr)
+        If Not UInt32.TryParse(TB_SequenceNbr.Text, lSequenceNbr) Then lTransferNbr = 0
 
         ' *** Test the parameters
         ' Test the boundary of the number of read sequence.
@@ -439,6 +443,7 @@ Public Class CyclicAcquisition
 
             ' *** Create the socket thread.
             ' Channel Settings
+            Try
             Client = New ZenlaRix.AsyncClientStream
             SocketClient = Nothing
             SocketClient = New System.Net.Sockets.Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
@@ -491,7 +496,7 @@ Public Class CyclicAcquisition
                         ' *** MSXE170x.MFIncCounterDisableAndReleaseLatchRegister :
                         ' Disables and releases the latch register which have been initialised and enable by MFIncCounterInitAndEnableLatchRegister function.
                         For iIndex = 0 To 3
-                            If (CounterList(iIndex).Enabled) Then
+                            If (CounterList(iIndex).Checked) Then
                                 MSXE170x.MFIncCounterDisableAndReleaseLatchRegister(iIndex, 1, 0, Status)
                             End If
                         Next
@@ -524,7 +529,7 @@ Public Class CyclicAcquisition
                     ' *** MSXE170x.MFIncCounterDisableAndReleaseLatchRegister :
                     ' Disables and releases the latch register which have been initialised and enable by MFIncCounterInitAndEnableLatchRegister function.
                     For i = 0 To 3
-                        If (CounterList(i).Enabled) Then
+                        If (CounterList(i).Checked) Then
                             MSXE170x.MFIncCounterDisableAndReleaseLatchRegister(i, 1, 0, Status)
                         End If
                     Next
@@ -536,7 +541,7 @@ Public Class CyclicAcquisition
                     DisplayTimer.Enabled = True
                     '  Start the current Socket thread
                     ClientThread.Priority = ThreadPriority.Lowest
-                    ClientThread.Start()
+                    ClientThread.Start(Client)
 
                     ' Function validations
                     B_CounterInitialisation.Enabled = False
@@ -549,6 +554,10 @@ Public Class CyclicAcquisition
                     GB_Acquisition.Enabled = False
                 End If
             End If
+            Catch Exc As Exception
+                bError = True
+                MessageBox.Show("SOAP connection exception occur : " & Exc.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            End Try
 
             ' On error close the socket and release the variables
             If (bError = True) Then
@@ -621,7 +630,7 @@ Public Class CyclicAcquisition
     ' ************************************************************************
     ' *** Client thread routin
     ' ************************************************************************
-    Private Sub ClientThreadFct()
+    Private Sub ClientThreadFct(ByVal Client As ZenlaRix.AsyncClientStream)
         Dim bData() As Byte
         Dim i As Integer = 0
         Dim k As Integer = 0

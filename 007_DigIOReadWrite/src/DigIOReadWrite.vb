@@ -194,9 +194,11 @@ Public Class DigIOReadWrite
                     ReturnError = -1
                     MessageBox.Show("DigitalIOWriteChannelValue Exception occur : " & exc.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
-                'Set digital io on and set button text to "On" in green
-                B_Control.Text = "On"
-                B_Control.ForeColor = Color.Green
+                'Set digital io on and set button text to "On" in green, once written
+                If ReturnError = 0 Then
+                    B_Control.Text = "On"
+                    B_Control.ForeColor = Color.Green
+                End If
             Else
                 'If button text is "On", we want to set the channel to off
                 'Call web method to write digital io channel value
@@ -211,9 +213,11 @@ Public Class DigIOReadWrite
                     ReturnError = -1
                     MessageBox.Show("DigitalIOWriteChannelValue Exception occur : " & exc.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 End Try
-                'Set digital io off and set button text to "Off" in red
-                B_Control.Text = "Off"
-                B_Control.ForeColor = Color.Red
+                'Set digital io off and set button text to "Off" in red, once written
+                If ReturnError = 0 Then
+                    B_Control.Text = "Off"
+                    B_Control.ForeColor = Color.Red
+                End If
             End If
         End If
 
@@ -238,6 +242,7 @@ Public Class DigIOReadWrite
         Dim PortIndex As ULong
         Dim ChannelIndex As ULong
         Dim ChannelValue As ULong
+        Dim Octet As ULong
 
         'Disable refresh timer
         RefreshTimer.Enabled = False
@@ -258,12 +263,12 @@ Public Class DigIOReadWrite
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
-            ' Each part must read as 0 to 255 through Val; the text itself, not the Val result,
-            ' goes into the URL.
-            If Val(TB_IPAddress_0.Text) >= 0 And Val(TB_IPAddress_0.Text) < 256 Then
-                If Val(TB_IPAddress_1.Text) >= 0 And Val(TB_IPAddress_1.Text) < 256 Then
-                    If Val(TB_IPAddress_2.Text) >= 0 And Val(TB_IPAddress_2.Text) < 256 Then
-                        If Val(TB_IPAddress_3.Text) >= 0 And Val(TB_IPAddress_3.Text) < 256 Then
+            ' Each part must be decimal digits for 0 to 255, since the text itself goes into the
+            ' URL.
+            If UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256 Then
+                If UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256 Then
+                    If UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256 Then
+                        If UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso Octet < 256 Then
                             MSXECommon.Url = "http://" & TB_IPAddress_0.Text & "." & TB_IPAddress_1.Text & "." & TB_IPAddress_2.Text & "." & TB_IPAddress_3.Text & ":5555"
                             MSXE170x.Url = MSXECommon.Url
                         Else
@@ -328,6 +333,7 @@ Public Class DigIOReadWrite
                             ' toggle from the caption alone.
                             If ReadResponse.iReturnValue <> 0 Then
                                 'If return error is different from 0 then display an error message
+                                ReturnError = ReadResponse.iReturnValue
                                 MessageBox.Show("DigitalIOReadChannelValue Error : " & ReadResponse.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 Exit For
                             Else
@@ -352,6 +358,10 @@ Public Class DigIOReadWrite
                             Exit For
                         End If
                     Next ChannelIndex
+                    ' A failed read ends the port loop too.
+                    If ReturnError <> 0 Then
+                        Exit For
+                    End If
                 Else
                     ' Input channels cannot be written, so their controls are disabled.
                     L_DigOutChannel(PortIndex * 2 + 0).Enabled = False
@@ -362,8 +372,8 @@ Public Class DigIOReadWrite
                 End If
             Next PortIndex
 
-            ' Reached only if every port was configured; an exception while reading outputs still
-            ' keeps the form in the stopped state.
+            ' Reached only if every port was configured; a failed read of an output still keeps the
+            ' form in the stopped state.
             If ReturnError = 0 Then
 
                 'Enable refresh timer
@@ -416,6 +426,8 @@ Public Class DigIOReadWrite
                 DefaultResponse = MSXE170x.DigitalIOReadChannelValue(ChannelIndex, ChannelValue)
                 If DefaultResponse.iReturnValue <> 0 Then
                     'If return error is different from 0 then display an error message
+                    ReturnError = DefaultResponse.iReturnValue
+                    RefreshTimer.Enabled = False
                     MessageBox.Show("DigitalIOReadChannelValue Error : " & DefaultResponse.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit For
                 Else
@@ -435,6 +447,7 @@ Public Class DigIOReadWrite
             Catch exc As System.Exception
                 'If exception occurs we need to exit because of a timeout on the client
                 ReturnError = -1
+                RefreshTimer.Enabled = False
                 MessageBox.Show("DigitalIOReadChannelValue Exception occur : " & exc.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit For
             End Try
@@ -442,8 +455,8 @@ Public Class DigIOReadWrite
 
         'If return error is different from 0 then stop reading and writing
         If ReturnError <> 0 Then
-            ' Only an exception sets ReturnError here; a nonzero return value ends this tick
-            ' without stopping the timer.
+            ' A nonzero return value or an exception sets ReturnError here; the timer was
+            ' stopped before its message box, so no tick runs while the box is open.
             StopSample_Click(Nothing, Nothing)
         End If
 

@@ -74,7 +74,7 @@ Public Class DigIOShortCircuit
     Private Sub B_InitPorts_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B_InitPorts.Click
         Dim iReturnValue As Integer
         Dim syserrno As Integer
-        Dim iPort, iChannel As ULong
+        Dim iPort, iChannel, Octet As ULong
         iPort = 0
         iChannel = 0
         syserrno = 0
@@ -85,21 +85,21 @@ Public Class DigIOShortCircuit
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
-            ' Each octet must lie in 0 to 255. Empty fields were already rejected above, before
-            ' any parsing.
-            If Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) < 0 Or Convert.ToUInt64(TB_IPAddress_0.Text.ToString, 10) >= 256 Then
+            ' Each octet must be decimal digits for 0 to 255. Empty fields were already rejected
+            ' above.
+            If Not UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, Octet) OrElse Octet >= 256 Then
                 MessageBox.Show("The IP address (part 1) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             Else
-                If Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) < 0 Or Convert.ToUInt64(TB_IPAddress_1.Text.ToString, 10) >= 256 Then
+                If Not UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, Octet) OrElse Octet >= 256 Then
                     MessageBox.Show("The IP address (part 2) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
                 Else
-                    If Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) < 0 Or Convert.ToUInt64(TB_IPAddress_2.Text.ToString, 10) >= 256 Then
+                    If Not UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, Octet) OrElse Octet >= 256 Then
                         MessageBox.Show("The IP address (part 3) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                         Exit Sub
                     Else
-                        If Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) < 0 Or Convert.ToUInt64(TB_IPAddress_3.Text.ToString, 10) >= 256 Then
+                        If Not UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, Octet) OrElse Octet >= 256 Then
                             MessageBox.Show("The IP address (part 4) you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             Exit Sub
                         End If

@@ -60,6 +60,7 @@ Partial Public Class DigIOWatchdog
         Dim ErrorCode As Integer
         Dim reply As Integer
         Dim ports As ULong = 0
+        Dim Octet As ULong
 
         reply = 0
         ErrorCode = 0
@@ -67,12 +68,12 @@ Partial Public Class DigIOWatchdog
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         Else
-            ' Each octet must parse as a decimal number below 256; text that is not a decimal
-            ' number makes Convert.ToUInt64 throw here.
-            If ((Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_0.Text.ToString(), 10) < 256)) Then
-                If ((Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_1.Text.ToString(), 10) < 256)) Then
-                    If ((Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_2.Text.ToString(), 10) < 256)) Then
-                        If ((Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) >= 0) And (Convert.ToUInt64(TB_IPAddress_3.Text.ToString(), 10) < 256)) Then
+            ' Each octet must be decimal digits below 256; other text lands on that part's
+            ' message.
+            If (UInt64.TryParse(TB_IPAddress_0.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso (Octet < 256)) Then
+                If (UInt64.TryParse(TB_IPAddress_1.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso (Octet < 256)) Then
+                    If (UInt64.TryParse(TB_IPAddress_2.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso (Octet < 256)) Then
+                        If (UInt64.TryParse(TB_IPAddress_3.Text, Globalization.NumberStyles.None, Nothing, Octet) AndAlso (Octet < 256)) Then
                             ' Any watchdog already running is stopped before the module is
                             ' reconfigured; on the first start this does nothing because the stop
                             ' button is still disabled.
@@ -145,7 +146,7 @@ Partial Public Class DigIOWatchdog
         channels = 0
 
         ' Channels 0 to 15 are written with 1 in order and the loop stops at the first nonzero
-        ' return.
+        ' return or exception.
         For channels = 0 To 15 Step 1
             Try
                 ErrorCode = MSXE170x.DigitalIOWriteChannelValue(channels, 1, reply)
@@ -154,6 +155,8 @@ Partial Public Class DigIOWatchdog
                     Exit For
                 End If
             Catch ex As Exception
+                ErrorCode = -1
+                MessageBox.Show("DigitalIOWriteChannelValue Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Exit For
 
             End Try
@@ -213,6 +216,8 @@ Partial Public Class DigIOWatchdog
             ErrorCode = MSXE170x.IOWatchdogGetStatusAndValue(0, ControlAndStatus, OutputValue, TIMEOUT)
 
             If (ErrorCode.iReturnValue <> 0) Then
+                ' No tick may run while the box is open.
+                Me.TestTimer.Enabled = False
                 MessageBox.Show("IOWatchdogGetStatusAndValue Error : " & ErrorCode.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 ' Exit Try leaves ErrorCode nonzero, so the check after the block stops the
                 ' watchdog.
@@ -237,6 +242,7 @@ Partial Public Class DigIOWatchdog
 
         Catch ex As Exception
             ErrorCode.iReturnValue = -1
+            Me.TestTimer.Enabled = False
             MessageBox.Show("WatchdogGetStatusAndValue Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 

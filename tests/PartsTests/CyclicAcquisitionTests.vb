@@ -157,4 +157,45 @@ Public Class CyclicAcquisitionTests
             Assert.NotEqual(0, StandIn.ReadCounter(2, Value))
         End Using
     End Sub
+
+    ''' <summary>The latches are set on the ticked counters, then the synchro timer refuses a time of 0: they are released again.</summary>
+    <Fact>
+    Public Sub StartCyclicAcquisition_ASynchroTimerErrorReleasesTheLatches()
+        Using Device As New StandIn(), Driver = Initialised()
+            Driver.SetText("TB_TransferNbr", "2")
+            Driver.SetText("TB_SequenceNbr", "0")
+            Driver.Choose("LB_ReadTime", 1)
+            Driver.SetText("TB_TimeValue", "0")
+            Driver.Click("B_StartCounterAcquisition")
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
+            Assert.Contains("InitAndStartSynchroTimer Error", Driver.MessageBoxTexts(0))
+            Dim SysErrNo As Integer
+            Assert.NotEqual(0, StandIn.Module170x().MFIncCounterDisableAndReleaseLatchRegister(0, 1, 0, SysErrNo))
+            Assert.NotEqual(0, StandIn.Module170x().MFIncCounterDisableAndReleaseLatchRegister(2, 1, 0, SysErrNo))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartCyclicAcquisition_AFailedDataConnectionIsShownAndStartStaysOffered()
+        Using Device As New StandIn(), Driver = Initialised()
+            Driver.SetText("TB_IPAddress_3", "2")
+            StartAcquisition(Driver, "2", "0")
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
+            Assert.Contains("SOAP connection exception occur", Driver.MessageBoxTexts(0))
+            Assert.True(Driver.Enabled("B_StartCounterAcquisition"))
+            Assert.False(Driver.Enabled("B_StopCounterAcquisition"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NumberBoxesWithText_ShowTheirMessages()
+        Using Device As New StandIn(), Driver = Initialised()
+            StartAcquisition(Driver, "x", "0")
+            Driver.SetText("TB_WriteValue", "x")
+            Driver.Click("B_WriteCounter")
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 1, "both messages")
+            Assert.Contains("Number of read sequence to acquire not OK", Driver.MessageBoxTexts(0))
+            Assert.Contains("The counter value to write must be comprised between 0 and 4294967295.", Driver.MessageBoxTexts(1))
+        End Using
+    End Sub
 End Class

@@ -208,4 +208,25 @@ Public Class DigitalIOTests
             Assert.NotEqual(0, StandIn.Module170x().IOWatchdogStopAndRelease(0, SysErrNo))
         End Using
     End Sub
+
+    ''' <summary>Text that is no number in an address part is refused with that part's message.</summary>
+    <Theory, InlineData("003", "button1"), InlineData("003", "button2"), InlineData("005", "B_Connect"), InlineData("007", "StartSample"),
+        InlineData("008", "B_InitPorts"), InlineData("009", "B_InitPorts")>
+    Public Sub AnAddressPartWithText_ShowsThatPartsMessage(ByVal Part As String, ByVal Button As String)
+        Dim Form As Form
+        Select Case Part
+            Case "003" : Form = New ReferenceVoltageActivation.ReferenceVoltageActivation()
+            Case "005" : Form = New CyclicAcquisition.CyclicAcquisition()
+            Case "007" : Form = New DigIOReadWrite.DigIOReadWrite()
+            Case "008" : Form = New DigIOShortCircuit.DigIOShortCircuit()
+            Case Else : Form = New DigIOWatchdog.DigIOWatchdog()
+        End Select
+        Using Device As New StandIn(), Driver = Opened(Form)
+            If Part = "003" Then Driver.Choose("comboBox1", 0)
+            Driver.SetText("TB_IPAddress_2", "1a")
+            Driver.Click(Button)
+            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the message")
+            Assert.Contains("The IP address (part 3) you enter is not valid, please try again.", Driver.MessageBoxTexts(0))
+        End Using
+    End Sub
 End Class
