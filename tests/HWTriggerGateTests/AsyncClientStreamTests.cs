@@ -2,6 +2,7 @@ using System;
 using System.Net;
 using System.Net.Sockets;
 using System.Threading;
+using System.Threading.Tasks;
 using CallaLor.ZenlaRix;
 using Xunit;
 
@@ -96,6 +97,20 @@ namespace HWTriggerGateTests
 			AsyncClientStream noFrameSize = NewStream();
 			noFrameSize.SingleFramesSize = 0;
 			Assert.False(noFrameSize.Start(programSide));
+		}
+
+		/// <summary>A set of 8 MiB is larger than any socket buffer here.</summary>
+		[Fact]
+		public void Start_TakesASetLargerThanTheSocketBuffer()
+		{
+			AsyncClientStream stream = new AsyncClientStream { SingleFramesSize = 8 * 1024 * 1024, NbrOfFrames = 1 };
+			Assert.True(stream.Start(programSide));
+			byte[] set = new byte[stream.DataStreamSize];
+			set[set.Length - 1] = 7;
+			Task.Run(() => moduleSide.Send(set));
+			byte[] block = stream.ReadData();
+			Assert.Equal(7, block[set.Length - 1]);
+			Assert.True(stream.Stoop());
 		}
 	}
 }

@@ -371,7 +371,7 @@ namespace CyclicAcquisitionHWTriggerGate
 				Client.Start(SocketClient);
 				// The thread is only created here; it is started after the catch so a failed setup
 				// never leaves a reader running.
-				oThread = new Thread(new ThreadStart(ClientThreadFct));
+				oThread = new Thread(new ParameterizedThreadStart(ClientThreadFct));
 				DisplayText = "";
 			} catch (Exception KeyExcept)
 			{
@@ -383,7 +383,7 @@ namespace CyclicAcquisitionHWTriggerGate
 			// The reader runs at lowest priority so the UI stays responsive while it parses
 			// blocks.
 			oThread.Priority = ThreadPriority.Lowest;
-			oThread.Start();
+			oThread.Start(Client);
 			counterInitialisationButton.Enabled = false;
 			counterReleaseInitialisationButton.Enabled = false;
 			clearCounterButton.Enabled = true;
@@ -470,8 +470,10 @@ namespace CyclicAcquisitionHWTriggerGate
 			/// <summary>
 		/// Wait for acquisition data and display it
 		/// </summary>
-		private void ClientThreadFct()
+		private void ClientThreadFct(object Stream)
 		{
+			// The thread reads the stream it was started with; a stop or restart may replace Client.
+			AsyncClientStream Client = (AsyncClientStream)Stream;
 			byte[] pbBuffer;
 			int counter = 0;
 			int SourceCounterNumber = 0;

@@ -102,9 +102,8 @@ namespace CallaLor.ZenlaRix
                 }
                 
                 // Example: a 2097152-byte socket buffer and 64000-byte sets give (2097152 / 64000)
-                // * 10 = 320 buffers. A set larger than the socket buffer gives zero buffers, and
-                // the modulo on the next call then divides by zero.
-                NbrOfStreams = (SocketClient.ReceiveBufferSize / DataStreamSize) * 10;
+                // * 10 = 320 buffers. A set larger than the socket buffer still gets a ring of two.
+                NbrOfStreams = Math.Max(2, (SocketClient.ReceiveBufferSize / DataStreamSize) * 10);
                 
                 bStreamDataBuffer = new byte[NbrOfStreams][];
                 
@@ -127,7 +126,9 @@ namespace CallaLor.ZenlaRix
             else
             {
                 // When the reader is too slow, null is returned, and both reception loops stop
-                // because they require a non-null buffer.
+                // because they require a non-null buffer; so does ReadData once woken.
+                Initialised = false;
+                receiveDone.Set();
                 MessageBox.Show("Sample buffer overflow", "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
                 return null;
             }
@@ -304,9 +305,19 @@ namespace CallaLor.ZenlaRix
  
             if (asyn.IsCompleted && Initialised)
             {
-                // EndReceive can throw, for instance after Stoop shuts the socket; nothing here
-                // catches it.
-                RetSocketReceive = sClient.EndReceive(asyn);
+                // EndReceive throws when the connection fails; that stops the sample, as in
+                // ClientThreadFct.
+                try
+                {
+                    RetSocketReceive = sClient.EndReceive(asyn);
+                }
+                catch (Exception Ex)
+                {
+                    Initialised = false;
+                    receiveDone.Set();
+                    MessageBox.Show("Socket reception exception occur : " + Ex.Message, "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
+                    return;
+                }
 
                 // Zero bytes received means the module closed the connection.
                 if (RetSocketReceive <= 0)
