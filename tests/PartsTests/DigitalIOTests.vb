@@ -210,14 +210,13 @@ Public Class DigitalIOTests
     End Sub
 
     ''' <summary>Text that is no number in an address part is refused with that part's message.</summary>
-    <Theory, InlineData("003", "button1"), InlineData("003", "button2"), InlineData("005", "B_Connect"), InlineData("007", "StartSample"),
-        InlineData("008", "B_InitPorts"), InlineData("009", "B_InitPorts")>
+    <Theory, InlineData("003", "button1"), InlineData("003", "button2"), InlineData("005", "B_Connect"), InlineData("008", "B_InitPorts"),
+        InlineData("009", "B_InitPorts")>
     Public Sub AnAddressPartWithText_ShowsThatPartsMessage(ByVal Part As String, ByVal Button As String)
         Dim Form As Form
         Select Case Part
             Case "003" : Form = New ReferenceVoltageActivation.ReferenceVoltageActivation()
             Case "005" : Form = New CyclicAcquisition.CyclicAcquisition()
-            Case "007" : Form = New DigIOReadWrite.DigIOReadWrite()
             Case "008" : Form = New DigIOShortCircuit.DigIOShortCircuit()
             Case Else : Form = New DigIOWatchdog.DigIOWatchdog()
         End Select

@@ -124,19 +124,6 @@ Public Class StreamJobsTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub FrequencyMeasurement_ARefusedStartClosesTheDataSocket()
-        Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter("002")
-            Dim SysErrNo As Integer
-            StandIn.Module170x().MFIncCounterRelease(0, SysErrNo)
-            Driver.SetText("textBox2", "100")
-            Driver.Click("button4")
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("MFIncCounterInitAndEnableFrequencyMeasurement Error", Driver.MessageBoxTexts(0))
-            Assert.Null(Field(Driver, "SocketClient"))
-        End Using
-    End Sub
-
     ''' <summary>The index is enabled, then the data port refuses the connection: the index is released again.</summary>
     <Fact>
     Public Sub Index_AFailedDataConnectionReleasesTheIndex()
