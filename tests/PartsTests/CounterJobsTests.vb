@@ -96,8 +96,7 @@ Public Class CounterJobsTests
             Assert.Equal(0, StandIn.Module170x().MFIncCounterRelease(0, SysErrNo))
             Driver.WaitFor(Function() Driver.Enabled("button1"), "the form back at its first state")
             Assert.False(Driver.Enabled("button2"))
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("MFIncCounterRead32BitValue Error", Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage("MFIncCounterRead32BitValue Error")
         End Using
     End Sub
 End Class

@@ -30,11 +30,11 @@ Public Class CyclicAcquisitionTests
         Return Regex.Matches(Driver.Text("TB_Values"), "Acquisition counter: (\d+) / Time stamp: \S+ \S+\.\d{3}\.\d{3} / counter: (\d) / source: (\d+) / value: (\d+)")
     End Function
 
-    Private Shared Sub StartAcquisition(ByVal Driver As FormDriver, ByVal PerTransfer As String, ByVal Total As String)
+    Private Shared Sub StartAcquisition(ByVal Driver As FormDriver, ByVal PerTransfer As String, ByVal Total As String, Optional ByVal TimeValue As String = "20")
         Driver.SetText("TB_TransferNbr", PerTransfer)
         Driver.SetText("TB_SequenceNbr", Total)
         Driver.Choose("LB_ReadTime", 1)
-        Driver.SetText("TB_TimeValue", "20")
+        Driver.SetText("TB_TimeValue", TimeValue)
         Driver.Click("B_StartCounterAcquisition")
     End Sub
 
@@ -120,8 +120,7 @@ Public Class CyclicAcquisitionTests
     Public Sub StartCyclicAcquisition_RefusesATotalBelowTheSequencesPerTransferUnlessZero()
         Using Device As New StandIn(), Driver = Initialised()
             StartAcquisition(Driver, "10", "5")
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the refusal")
-            Assert.Contains("Number of read sequence to acquire > total read sequence number", Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage("Number of read sequence to acquire > total read sequence number")
             Assert.False(Driver.Enabled("B_StopCounterAcquisition"))
             StartAcquisition(Driver, "10", "10")
             Assert.True(Driver.Enabled("B_StopCounterAcquisition"))
@@ -162,13 +161,8 @@ Public Class CyclicAcquisitionTests
     <Fact>
     Public Sub StartCyclicAcquisition_ASynchroTimerErrorReleasesTheLatches()
         Using Device As New StandIn(), Driver = Initialised()
-            Driver.SetText("TB_TransferNbr", "2")
-            Driver.SetText("TB_SequenceNbr", "0")
-            Driver.Choose("LB_ReadTime", 1)
-            Driver.SetText("TB_TimeValue", "0")
-            Driver.Click("B_StartCounterAcquisition")
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("InitAndStartSynchroTimer Error", Driver.MessageBoxTexts(0))
+            StartAcquisition(Driver, "2", "0", "0")
+            Driver.AssertFirstMessage("InitAndStartSynchroTimer Error")
             Dim SysErrNo As Integer
             Assert.NotEqual(0, StandIn.Module170x().MFIncCounterDisableAndReleaseLatchRegister(0, 1, 0, SysErrNo))
             Assert.NotEqual(0, StandIn.Module170x().MFIncCounterDisableAndReleaseLatchRegister(2, 1, 0, SysErrNo))
@@ -180,8 +174,7 @@ Public Class CyclicAcquisitionTests
         Using Device As New StandIn(), Driver = Initialised()
             Driver.SetText("TB_IPAddress_3", "2")
             StartAcquisition(Driver, "2", "0")
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("SOAP connection exception occur", Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage("SOAP connection exception occur")
             Assert.True(Driver.Enabled("B_StartCounterAcquisition"))
             Assert.False(Driver.Enabled("B_StopCounterAcquisition"))
         End Using

@@ -140,8 +140,7 @@ Public Class DigitalIOTests
                 StandIn.Module170x().DigitalIOInitPortConfiguration(CULng(Port), 0, SysErrNo)
             Next
             Driver.Click("B_TestShortCircuit")
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("DigitalIOTestShortCircuit Error : -4, syserrno : Channel port is not an output", Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage("DigitalIOTestShortCircuit Error : -4, syserrno : Channel port is not an output")
         End Using
     End Sub
 
@@ -224,8 +223,7 @@ Public Class DigitalIOTests
             If Part = "003" Then Driver.Choose("comboBox1", 0)
             Driver.SetText("TB_IPAddress_2", "1a")
             Driver.Click(Button)
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the message")
-            Assert.Contains("The IP address (part 3) you enter is not valid, please try again.", Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage("The IP address (part 3) you enter is not valid, please try again.")
         End Using
     End Sub
 End Class

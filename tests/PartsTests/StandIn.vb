@@ -137,6 +137,12 @@ Public Class FormDriver
         End While
     End Sub
 
+    ''' <summary>Waits for the first message box and checks that its text holds the words given.</summary>
+    Public Sub AssertFirstMessage(ByVal Words As String)
+        WaitFor(Function() MessageBoxTexts.Count > 0, "a message box")
+        Assert.Contains(Words, MessageBoxTexts(0))
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not Form.IsDisposed Then
             Form.Close()

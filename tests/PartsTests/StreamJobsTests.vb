@@ -83,7 +83,7 @@ Public Class StreamJobsTests
     Public Sub Stop_ReleasesTheFunctionAndClosesTheStream(ByVal Part As String)
         Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter(Part)
             StartFunction(Part, Driver, True)
-            Dim Stream As Object = Driver.Form.GetType().GetField("Client", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Driver.Form)
+            Dim Stream As Object = Field(Driver, "Client")
             Driver.Click("button5")
             Assert.True(Driver.Enabled("button4"))
             Assert.False(Driver.Enabled("button5"))
@@ -130,8 +130,7 @@ Public Class StreamJobsTests
         Using Device As New StandIn(), Driver = CounterJobsTests.StartCounter("004")
             Driver.SetText("TB_IPAddress_3", "2")
             StartFunction("004", Driver, False)
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the error box")
-            Assert.Contains("MFIncCounterInitAndEnableIndex Exception occur", Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage("MFIncCounterInitAndEnableIndex Exception occur")
             Dim SysErrNo As Integer
             Assert.NotEqual(0, StandIn.Module170x().MFIncCounterDisableAndReleaseIndex(0, SysErrNo))
             Assert.True(Driver.Enabled("button4"))
@@ -150,8 +149,7 @@ Public Class StreamJobsTests
             Driver.SetText("textBox2", "2")
             Driver.SetText(Box, Text)
             Driver.Click("button4")
-            Driver.WaitFor(Function() Driver.MessageBoxTexts.Count > 0, "the message")
-            Assert.Contains(Message, Driver.MessageBoxTexts(0))
+            Driver.AssertFirstMessage(Message)
             Assert.False(Driver.Enabled("button5"))
         End Using
     End Sub
