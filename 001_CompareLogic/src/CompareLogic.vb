@@ -47,7 +47,7 @@ Public Class CompareLogic
         epoch = New DateTime(1970, 1, 1, 0, 0, 0, 0)
         ' No time zone is applied, and a value outside the DateTime range makes the constructor
         ' throw ArgumentOutOfRangeException.
-        ConvertFromTime_T = New DateTime(CType(epoch.Ticks + timeTicks, Long))
+        ConvertFromTime_T = New DateTime(epoch.Ticks + timeTicks)
 
     End Function
 
@@ -447,7 +447,7 @@ Public Class CompareLogic
 
             If (Not IsNothing(Client)) Then
 
-                Client.Stoop()
+                Client.Stop()
                 Client = Nothing
 
             End If
@@ -648,16 +648,16 @@ Public Class CompareLogic
 
         Dim CounterId As UInt64 = Val(comboBox1.SelectedIndex)
         Dim TimeStamp As UInt64
-        Dim Epochs As UInt64
+        Dim TimeStampUS As UInt64
         Dim CounterValue As UInt64
 
-        Dim sec As Integer
         Dim milli As Integer
+        Dim micro As Integer
 
         Try
 
             'Call the read value of incremental count function.
-            Response = MSXE170x.MFIncCounterRead32BitValue(CounterId, CounterValue, Epochs, TimeStamp)
+            Response = MSXE170x.MFIncCounterRead32BitValue(CounterId, CounterValue, TimeStampUS, TimeStamp)
 
             ' Any nonzero return or exception puts the form back to its state before
             ' initialisation, as in button2_Click, but without calling MFIncCounterRelease.
@@ -688,9 +688,9 @@ Public Class CompareLogic
             Else
 
                 'Convert time stamp.
-                sec = (Convert.ToInt32(Epochs) \ 1000)
-                milli = Convert.ToInt32(Epochs) Mod 1000
-                label3.Text = "Counter value: " & CounterValue.ToString() & ", time stamp: " & ConvertFromTime_T(Convert.ToInt32(TimeStamp)).ToString() + "." + sec.ToString("D3") + "." + milli.ToString("D3")
+                milli = (Convert.ToInt32(TimeStampUS) \ 1000)
+                micro = Convert.ToInt32(TimeStampUS) Mod 1000
+                label3.Text = "Counter value: " & CounterValue.ToString() & ", time stamp: " & ConvertFromTime_T(Convert.ToInt32(TimeStamp)).ToString() + "." + milli.ToString("D3") + "." + micro.ToString("D3")
 
             End If
 
@@ -739,8 +739,8 @@ Public Class CompareLogic
     ''' </summary>
     Private Sub ClientThreadFct(ByVal Client As CallaLor.ZenlaRix.AsyncClientStream)
 
-        Dim sec As Integer
         Dim milli As Integer
+        Dim micro As Integer
 
         'Client treatment : loop until client socket is disconnected.
         While (True)
@@ -761,35 +761,36 @@ Public Class CompareLogic
 
             ' Each frame holds five Int32 values in machine byte order (little-endian on x86 and
             ' x64 Windows). Data must hold at least 20 bytes, or ToInt32 throws. Only frames whose
-            ' value at offset 12 is 0 change DisplayText.
-            Dim ErrCode As Long
-            Dim RelatedCounter As Long
-            Dim Epoch As Long
+            ' event type is 0 (a compare match) change DisplayText.
+            Dim TimeStampUS As Long
+            Dim EventType As Long
+            Dim CounterIndex As Long
             Dim NewValue As Long
             Dim Timestamp As Long
 
-            'Get the error code.
-            ErrCode = System.BitConverter.ToInt32(Data, 0)
+            'Get the microseconds of the time stamp.
+            TimeStampUS = System.BitConverter.ToInt32(Data, 0)
 
             'Get the time stamp.
             Timestamp = System.BitConverter.ToInt32(Data, 4)
 
-            'Get the epoch.
-            Epoch = System.BitConverter.ToInt32(Data, 8)
+            'Get the counter index.
+            CounterIndex = System.BitConverter.ToInt32(Data, 8)
 
-            'Get the related counter Id.
-            RelatedCounter = System.BitConverter.ToInt32(Data, 12)
+            'Get the event type.
+            EventType = System.BitConverter.ToInt32(Data, 12)
 
             'Get the value.
             NewValue = System.BitConverter.ToInt32(Data, 16)
 
             'Do processing with data like display or writting in a file...
-            If (RelatedCounter = 0) Then
+            If (EventType = 0) Then
 
                 'Define the variables.
-                sec = CInt(ErrCode \ 1000)
-                milli = CInt(ErrCode Mod 1000)
-                DisplayText = "Compare occurs on counter " + Epoch.ToString + " : " + NewValue.ToString + ", time stamp: " & ConvertFromTime_T(Timestamp).ToString() + "." + sec.ToString("D3") + "." + milli.ToString("D3")
+                milli = CInt(TimeStampUS \ 1000)
+                micro = CInt(TimeStampUS Mod 1000)
+                DisplayText = "Compare occurs on counter " + CounterIndex.ToString + " : " + NewValue.ToString + ", time stamp: " & ConvertFromTime_T(Timestamp).ToString() + "." + milli.ToString("D3") + "." + micro.ToString("D3")
+
             End If
         End While
 

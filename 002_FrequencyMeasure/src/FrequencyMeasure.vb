@@ -494,7 +494,7 @@ Public Class FrequencyMeasure
         If Not IsNothing(SocketClient) Then
             'Stop the client stream
             If Not IsNothing(Client) Then
-                Client.Stoop()
+                Client.Stop()
                 Client = Nothing
             End If
             Try

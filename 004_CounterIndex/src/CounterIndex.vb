@@ -671,7 +671,7 @@ Public Class CounterIndex
         ' an open data connection.
         If IsNothing(SocketClient) = False Then
             If IsNothing(Client) = False Then
-                Client.Stoop()
+                Client.Stop()
                 Client = Nothing
             End If
 

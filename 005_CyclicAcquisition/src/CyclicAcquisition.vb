@@ -563,7 +563,7 @@ Public Class CyclicAcquisition
             If (bError = True) Then
                 ' On any failure during Start, the stream client and the socket are torn down
                 ' here, and the buttons keep their previous state.
-                Client.Stoop()
+                Client.Stop()
                 Try
                     SocketClient.Shutdown(SocketShutdown.Both)
                     SocketClient.Close()
@@ -585,7 +585,7 @@ Public Class CyclicAcquisition
         Dim Status As Integer = 0
 
         ' *** Close the thread
-        Client.Stoop()
+        Client.Stop()
         Try
             SocketClient.Shutdown(SocketShutdown.Both)
             SocketClient.Close()

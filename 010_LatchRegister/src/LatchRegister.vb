@@ -508,7 +508,7 @@ Public Class LatchRegister
         If (IsNothing(SocketClient) = False) Then
             If (IsNothing(Client) = False) Then
                 ' The stream client is stopped before the socket it reads from is shut down.
-                Client.Stoop()
+                Client.Stop()
                 Client = Nothing
             End If
 

@@ -59,7 +59,7 @@ Public Class AsyncClientStreamTests
         SendInPieces(0, 7, 13, 25, 35)
         AssertBlock(0, Stream.ReadData())
         AssertBlock(40, Stream.ReadData())
-        Assert.True(Stream.Stoop())
+        Assert.True(Stream.Stop())
     End Sub
 
     <Fact>
@@ -69,21 +69,21 @@ Public Class AsyncClientStreamTests
         SendInPieces(0, 3, 50, 27)
         AssertBlock(0, Stream.ReadData())
         AssertBlock(40, Stream.ReadData())
-        Assert.True(Stream.Stoop())
+        Assert.True(Stream.Stop())
     End Sub
 
     <Fact>
-    Public Sub Stoop_MakesWaitingReadDataReturnNothing()
+    Public Sub Stop_MakesWaitingReadDataReturnNothing()
         Dim Stream = NewStream()
         Assert.True(Stream.Start(ProgramSide))
         Dim Stopper As New Thread(Sub()
                                       Thread.Sleep(200)
-                                      Stream.Stoop()
+                                      Stream.Stop()
                                   End Sub)
         Stopper.Start()
         Assert.Null(Stream.ReadData())
         Stopper.Join()
-        Assert.False(Stream.Stoop())
+        Assert.False(Stream.Stop())
     End Sub
 
     <Fact>

@@ -120,7 +120,7 @@ Public Class StreamJobsTests
                 Driver.Click("button2")
             End If
             Assert.Null(Field(Driver, "Client"))
-            Assert.False(Stream.Stoop(), "the stream was still running")
+            Assert.False(Stream.Stop(), "the stream was still running")
         End Using
     End Sub
 

@@ -104,7 +104,7 @@ Public Class AsyncClientStream
                 End If
             End While
         Catch excp As Exception
-            ' After Stoop has cleared Initialised, the shutdown-induced error is silent.
+            ' After Stop has cleared Initialised, the shutdown-induced error is silent.
             If Initialised Then
                 Initialised = False
                 receiveDone.Set()
@@ -141,7 +141,7 @@ Public Class AsyncClientStream
         Return False
     End Function
 
-    Public Function Stoop() As Boolean
+    Public Function [Stop]() As Boolean
         If Initialised Then
             ' Clearing Initialised ends the thread, callback and ReadData loops; Set wakes a
             ' blocked reader.
