@@ -88,7 +88,7 @@ Public Class FrequencyMeasure
 
                         ' Calling Web service and handling exception by a try block
                         Try
-                            ReturnCode = MSXE170x.MFIncCounterInit(Convert.ToUInt64(CounterIndex), Convert.ToUInt64(CounterMode), Convert.ToUInt64(CounterOption), Convert.ToUInt64(0), Convert.ToUInt64(0), Convert.ToUInt64(0), Convert.ToUInt64(0), CounterValue)
+                            ReturnCode = MSXE170x.MFIncCounterInit(Convert.ToUInt64(CounterIndex), Convert.ToUInt64(CounterMode), Convert.ToUInt64(CounterOption), 0, 0, 0, 0, CounterValue)
 
                             If ReturnCode = 0 Then
                                 Me.button1.Enabled = False
@@ -341,18 +341,18 @@ Public Class FrequencyMeasure
     ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles timer1.Tick
         Dim CounterIndex As UInt64
-        Dim ClockFrequency As UInt64
+        Dim TimeStampSubSeconds As UInt64
         Dim Timestamp As UInt64
         Dim CounterValue As UInt64
         Dim Fraction As Integer
-        Dim Second As Integer
+        Dim Millisecond As Integer
 
         ' Getting value of input parameters
         CounterIndex = Convert.ToUInt64(Val(Me.comboBox1.SelectedIndex))
 
         Try
             ' Calling Web service and handling exception by a try block
-            Response = MSXE170x.MFIncCounterRead32BitValue(CounterIndex, CounterValue, ClockFrequency, Timestamp)
+            Response = MSXE170x.MFIncCounterRead32BitValue(CounterIndex, CounterValue, TimeStampSubSeconds, Timestamp)
             ' A non-zero return is treated as loss of the counter, and the form is put back to its
             ' pre-init state.
             If Response.iReturnValue <> 0 Then
@@ -376,14 +376,14 @@ Public Class FrequencyMeasure
                 Exit Sub
             End If
 
-            ' "\" is integer division. For example, 12345 gives Second 12 and
+            ' "\" is integer division. For example, 12345 gives Millisecond 12 and
             ' Fraction 345, shown as ".012.345". Values above Int32.MaxValue throw here and land
             ' in the Catch, which resets the form to its pre-init state.
-            Second = Convert.ToInt32(ClockFrequency) \ 1000
-            Fraction = Convert.ToInt32(ClockFrequency) Mod 1000
+            Millisecond = Convert.ToInt32(TimeStampSubSeconds) \ 1000
+            Fraction = Convert.ToInt32(TimeStampSubSeconds) Mod 1000
 
             Me.label3.Text = "Counter value: " + CounterValue.ToString + _
-                    ", time stamp: " + ConvertFromTime_T(Convert.ToInt32(Timestamp)).ToString + "." + Second.ToString("D3") + "." + Fraction.ToString("D3")
+                    ", time stamp: " + ConvertFromTime_T(Convert.ToInt32(Timestamp)).ToString + "." + Millisecond.ToString("D3") + "." + Fraction.ToString("D3")
 
         Catch ex As Exception
             Me.button18.Enabled = False
@@ -419,8 +419,8 @@ Public Class FrequencyMeasure
         If Not (Me.textBox2.Text = "") Then
             ' The interval must be a whole number between 1 and 65535.
             If UInt64.TryParse(Me.textBox2.Text, FrequencyTimingInterval) AndAlso (FrequencyTimingInterval >= 1) And (FrequencyTimingInterval <= 65535) Then
-                FrequencyTimingInterval = Convert.ToUInt64(Me.textBox2.Text.ToString)
                 Try
+
                     Client = New CallaLor.ZenlaRix.AsyncClientStream
                     Client.SingleFramesSize = 20
                     Client.NbrOfFrames = 1
@@ -570,10 +570,10 @@ Public Class FrequencyMeasure
                 Dim TimeStampSubSeconds As Long
                 Dim TimeStampSeconds As Long
                 Dim CounterIndex As Long
-                Dim SelectedChannelList As Long
+                Dim EventType As Long
                 Dim CounterValue As Long
                 Dim Fraction As Integer
-                Dim Second As Integer
+                Dim Millisecond As Integer
                 Dim FrequencyHz As Double
 
                 ' A frame is five 32-bit integers in host byte order at offsets 0, 4, 8, 12 and
@@ -582,16 +582,16 @@ Public Class FrequencyMeasure
                 TimeStampSubSeconds = System.BitConverter.ToInt32(DataReceivedFromServer, 0)
                 TimeStampSeconds = System.BitConverter.ToInt32(DataReceivedFromServer, 4)
                 CounterIndex = System.BitConverter.ToInt32(DataReceivedFromServer, 8)
-                SelectedChannelList = System.BitConverter.ToInt32(DataReceivedFromServer, 12)
+                EventType = System.BitConverter.ToInt32(DataReceivedFromServer, 12)
                 CounterValue = System.BitConverter.ToInt32(DataReceivedFromServer, 16)
 
-                ' Frames with any other channel list value are read but not shown and do not set
-                ' FrequencyMeasureOccur.
-                If SelectedChannelList = 1 Then
+                ' Frames of any other event type than 1 (a frequency measurement) are read but
+                ' not shown and do not set FrequencyMeasureOccur.
+                If EventType = 1 Then
 
-                    ' Here "\" is integer division. For example, 123456 splits into Second 123 and
-                    ' Fraction 456.
-                    Second = TimeStampSubSeconds \ 1000
+                    ' Here "\" is integer division. For example, 123456 splits into Millisecond 123
+                    ' and Fraction 456.
+                    Millisecond = TimeStampSubSeconds \ 1000
                     Fraction = TimeStampSubSeconds Mod 1000
 
                     ' This works out to CounterValue × 10,000,000 / interval, using the interval as
@@ -601,7 +601,8 @@ Public Class FrequencyMeasure
                     ' instead of an exception.
                     FrequencyHz = 1 / (FrequencyTimingInterval * 100UL / CounterValue / 1000000000)
                     Me.DisplayText = "Freq. meas. on counter " + CounterIndex.ToString + " : " + CounterValue.ToString + ", " + _
-                        FrequencyHz.ToString("F3") + "Hz, time stamp: " + ConvertFromTime_T(TimeStampSeconds).ToString + "." + Second.ToString("D3") + "." + Fraction.ToString("D3")
+                        FrequencyHz.ToString("F3") + "Hz, time stamp: " + ConvertFromTime_T(TimeStampSeconds).ToString + "." + Millisecond.ToString("D3")
+ + "." + Fraction.ToString("D3")
 
                     FrequencyMeasureOccur = True
 
