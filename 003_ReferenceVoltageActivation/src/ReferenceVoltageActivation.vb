@@ -63,7 +63,7 @@ Public Class ReferenceVoltageActivation
     ' This method activate the reference voltage 
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
 
-        Dim MFCommon As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0, Octet As UInt64 = 0
+        Dim MFModuleIndex As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0, Octet As UInt64 = 0
 
         ' IP address verification ...
         If (TB_IPAddress_0.Text.ToString() = "" Or TB_IPAddress_1.Text.ToString() = "" Or TB_IPAddress_2.Text.ToString() = "" Or TB_IPAddress_3.Text.ToString() = "") Then
@@ -82,13 +82,13 @@ Public Class ReferenceVoltageActivation
                             MSXE170x.Url = MSXECommon.Url
                             ' The buttons start disabled and are enabled only after an index is
                             ' chosen, so this is 0 to 3 and picks the sub-module in list order.
-                            MFCommon = Convert.ToUInt64(comboBox1.SelectedIndex)
+                            MFModuleIndex = Convert.ToUInt64(comboBox1.SelectedIndex)
                             Try
 
                                 ' The second argument is 1 here and 0 in the deactivate handler.
                                 ' That is the only difference between the two handlers, so any
                                 ' change must be made in both.
-                                StatusError = MSXE170x.MFCommonReferenceVoltageActivation(MFCommon, 1, 0, 0, Return_Value)
+                                StatusError = MSXE170x.MFCommonReferenceVoltageActivation(MFModuleIndex, 1, 0, 0, Return_Value)
 
                                 ' A nonzero status is a library error code. Return skips the label
                                 ' update, so the information line keeps whatever text it showed
@@ -127,7 +127,7 @@ Public Class ReferenceVoltageActivation
     ' This method deactivate the reference voltage 
     Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
 
-        Dim MFCommon As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0, Octet As UInt64 = 0
+        Dim MFModuleIndex As UInt64 = 0, StatusError As Integer = 0, Return_Value As Integer = 0, Octet As UInt64 = 0
 
         ' IP address verification ...
         If (TB_IPAddress_0.Text.ToString() = "" Or TB_IPAddress_1.Text.ToString() = "" Or TB_IPAddress_2.Text.ToString() = "" Or TB_IPAddress_3.Text.ToString() = "") Then
@@ -140,13 +140,13 @@ Public Class ReferenceVoltageActivation
 
                             MSXECommon.Url = "http://" + TB_IPAddress_0.Text + "." + TB_IPAddress_1.Text + "." + TB_IPAddress_2.Text + "." + TB_IPAddress_3.Text + ":5555"
                             MSXE170x.Url = MSXECommon.Url
-                            MFCommon = Convert.ToUInt64(comboBox1.SelectedIndex)
+                            MFModuleIndex = Convert.ToUInt64(comboBox1.SelectedIndex)
                             Try
 
                                 ' The second argument is 0 here, which switches the reference
                                 ' voltage off. Otherwise this call matches the one in the activate
                                 ' handler.
-                                StatusError = MSXE170x.MFCommonReferenceVoltageActivation(MFCommon, 0, 0, 0, Return_Value)
+                                StatusError = MSXE170x.MFCommonReferenceVoltageActivation(MFModuleIndex, 0, 0, 0, Return_Value)
 
                                 If (StatusError <> 0) Then
                                     ' Important note :
