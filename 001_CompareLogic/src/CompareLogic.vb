@@ -790,7 +790,6 @@ Public Class CompareLogic
                 milli = CInt(TimeStampUS \ 1000)
                 micro = CInt(TimeStampUS Mod 1000)
                 DisplayText = "Compare occurs on counter " + CounterIndex.ToString + " : " + NewValue.ToString + ", time stamp: " & ConvertFromTime_T(Timestamp).ToString() + "." + milli.ToString("D3") + "." + micro.ToString("D3")
-
             End If
         End While
 

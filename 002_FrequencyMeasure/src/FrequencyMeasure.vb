@@ -420,7 +420,6 @@ Public Class FrequencyMeasure
             ' The interval must be a whole number between 1 and 65535.
             If UInt64.TryParse(Me.textBox2.Text, FrequencyTimingInterval) AndAlso (FrequencyTimingInterval >= 1) And (FrequencyTimingInterval <= 65535) Then
                 Try
-
                     Client = New CallaLor.ZenlaRix.AsyncClientStream
                     Client.SingleFramesSize = 20
                     Client.NbrOfFrames = 1
@@ -601,8 +600,7 @@ Public Class FrequencyMeasure
                     ' instead of an exception.
                     FrequencyHz = 1 / (FrequencyTimingInterval * 100UL / CounterValue / 1000000000)
                     Me.DisplayText = "Freq. meas. on counter " + CounterIndex.ToString + " : " + CounterValue.ToString + ", " + _
-                        FrequencyHz.ToString("F3") + "Hz, time stamp: " + ConvertFromTime_T(TimeStampSeconds).ToString + "." + Millisecond.ToString("D3")
- + "." + Fraction.ToString("D3")
+                        FrequencyHz.ToString("F3") + "Hz, time stamp: " + ConvertFromTime_T(TimeStampSeconds).ToString + "." + Millisecond.ToString("D3") + "." + Fraction.ToString("D3")
 
                     FrequencyMeasureOccur = True
 
