@@ -145,10 +145,10 @@ Public Class CounterIndex
             FctRetVal = MSXE170x.MFIncCounterInit(Convert.ToUInt64(lCounterIndex), _
                                         Convert.ToUInt64(lCounterMode), _
                                         Convert.ToUInt64(lCounterOptions), _
-                                        Convert.ToUInt64(&H0), _
-                                        Convert.ToUInt64(&H0), _
-                                        Convert.ToUInt64(&H0), _
-                                        Convert.ToUInt64(&H0), _
+                                        &H0, _
+                                        &H0, _
+                                        &H0, _
+                                        &H0, _
                                         ErrorCode)
 
             If FctRetVal <> 0 Then 'An error occurs
@@ -488,19 +488,19 @@ Public Class CounterIndex
 
             Else
 
-                Dim ss As Int32
+                Dim ms As Int32
                 Dim us As Int32
 
                 ' Convert.ToInt32 throws OverflowException for values above Int32.MaxValue. That
                 ' exception lands in the Catch below, which stops polling.
-                ss = Convert.ToInt32(lTimeStampUS) \ 1000
-                ' For example, 123456 gives ss = 123 and us = 456, displayed as ".123.456" after
+                ms = Convert.ToInt32(lTimeStampUS) \ 1000
+                ' For example, 123456 gives ms = 123 and us = 456, displayed as ".123.456" after
                 ' the date.
                 us = Convert.ToInt32(lTimeStampUS) Mod 1000
 
                 label3.Text = "Counter value: " & lCounterValue.ToString & _
                               ", time stamp: " & ConvertFromTime_T(Convert.ToInt32(lTimeStamp)).ToString & _
-                              "." & ss.ToString("D3") & _
+                              "." & ms.ToString("D3") & _
                               "." & us.ToString("D3")
 
             End If
@@ -566,10 +566,10 @@ Public Class CounterIndex
         Dim FctRetVal As Integer
         Dim ErrorCode As Integer
         Dim lCounterIndex As ULong = 0
-        Dim lCompareAloneFunction As ULong = 0
-        Dim ulIndexLogicOperator As ULong
+        Dim ulReferenceAction As ULong = 0
+        Dim ulIndexOperation As ULong
         Dim ulIndexAutoMode As ULong
-        ulIndexLogicOperator = 0
+        ulIndexOperation = 0
         ulIndexAutoMode = 0
 
         ErrorCode = 0
@@ -579,16 +579,16 @@ Public Class CounterIndex
         '**********************************************
         lCounterIndex = Convert.ToUInt64(comboBox1.SelectedIndex)
         ' Combo positions are sent directly as the index codes, and the fifth argument is zero.
-        lCompareAloneFunction = Convert.ToUInt64(comboBox6.SelectedIndex)
-        ulIndexLogicOperator = Convert.ToUInt64(comboBox9.SelectedIndex)
+        ulReferenceAction = Convert.ToUInt64(comboBox6.SelectedIndex)
+        ulIndexOperation = Convert.ToUInt64(comboBox9.SelectedIndex)
         ulIndexAutoMode = Convert.ToUInt64(comboBox7.SelectedIndex)
 
         '*** Call function and check the results
         '******************************************
         Try
             FctRetVal = MSXE170x.MFIncCounterInitAndEnableIndex(lCounterIndex, _
-                                                    lCompareAloneFunction, _
-                                                    ulIndexLogicOperator, _
+                                                    ulReferenceAction, _
+                                                    ulIndexOperation, _
                                                     ulIndexAutoMode, _
                                                     &H0, _
                                                     ErrorCode)
@@ -752,8 +752,8 @@ Public Class CounterIndex
             End If
             Dim lTimeStampUS As Long
             Dim lTimeStamp As Long
-            Dim lError As Long
-            Dim lEventSource As Long
+            Dim lEventType As Long
+            Dim lEventCounterIndex As Long
             Dim lIndexValue As Long
 
             ' Each frame holds five 4-byte integers at offsets 0, 4, 8, 12 and 16 (20 bytes,
@@ -761,27 +761,27 @@ Public Class CounterIndex
             ' in this loop catches the exception BitConverter throws on a shorter array.
             lTimeStampUS = BitConverter.ToInt32(ReceivedData, 0)
             lTimeStamp = BitConverter.ToInt32(ReceivedData, 4)
-            lEventSource = BitConverter.ToInt32(ReceivedData, 8)
-            lError = BitConverter.ToInt32(ReceivedData, 12)
+            lEventCounterIndex = BitConverter.ToInt32(ReceivedData, 8)
+            lEventType = BitConverter.ToInt32(ReceivedData, 12)
             lIndexValue = BitConverter.ToInt32(ReceivedData, 16)
 
-            Dim ss As Int32
+            Dim ms As Int32
             Dim us As Int32
 
-            ' Only frames whose field at offset 12 equals 4 update the text. Every other frame is
-            ' read and dropped.
-            If lError = 4 Then
+            ' Only frames whose event type (offset 12) is 4, an index event, update the text. Every
+            ' other frame is read and dropped.
+            If lEventType = 4 Then
                 ' The microsecond field is split into two 3-digit groups. For example, 123456
-                ' gives ss = 123 and us = 456, shown as ".123.456".
-                ss = CInt(lTimeStampUS \ 1000)
+                ' gives ms = 123 and us = 456, shown as ".123.456".
+                ms = CInt(lTimeStampUS \ 1000)
                 us = CInt(lTimeStampUS Mod 1000)
 
                 ' This runs on the worker thread and only swaps a string reference. DisplayTimer
                 ' copies it to label11 on the UI thread. Events arriving between two ticks
                 ' overwrite each other, so only the latest is shown.
-                DisplayText = "Index occurs on counter " & lEventSource.ToString & _
+                DisplayText = "Index occurs on counter " & lEventCounterIndex.ToString & _
                 " : " & lIndexValue.ToString & _
-                ", time stamp: " & ConvertFromTime_T(lTimeStamp).ToString & "." & ss.ToString("D3") & _
+                ", time stamp: " & ConvertFromTime_T(lTimeStamp).ToString & "." & ms.ToString("D3") & _
                 "." & us.ToString("D3")
 
             End If
