@@ -79,7 +79,7 @@ Public Class CyclicAcquisition
     End Function
     ' Second function that asssembled the seconds and m_seconds time (eg. 01.01.1970 0.003)
     Public Function ConvertFromTime_T(ByVal ulTimeStampHigh As ULong, ByVal ulTimeStampLow As ULong) As String
-        Dim dtmTimeStamp As Object
+        Dim dtmTimeStamp As DateTime
         Dim lTime As Long
         Dim ulMilliseconds As ULong
         Dim ulSubMilliseconds As ULong
@@ -114,20 +114,20 @@ Public Class CyclicAcquisition
         MSXE170x.Timeout = 2000
 
         ' Global init of the SOAP list boxes
-        CounterOptions0.Add(New ListData("Hysteresus on", CType(1, Long)))
-        CounterOptions0.Add(New ListData("Hysteresus off", CType(0, Long)))
-        CounterOptions1.Add(New ListData("Increment", CType(0, Long)))
-        CounterOptions1.Add(New ListData("Decrement", CType(1, Long)))
+        CounterOptions0.Add(New ListData("Hysteresus on", 1))
+        CounterOptions0.Add(New ListData("Hysteresus off", 0))
+        CounterOptions1.Add(New ListData("Increment", 0))
+        CounterOptions1.Add(New ListData("Decrement", 1))
 
         LB_IC_Option.DataSource = CounterOptions0
         LB_IC_Option.DisplayMember = "Item"
         LB_IC_Option.ValueMember = "Value"
 
         Dim CounterMode = New ArrayList
-        CounterMode.Add(New ListData("Simple mode", CType(1, Long)))
-        CounterMode.Add(New ListData("Double mode", CType(2, Long)))
-        CounterMode.Add(New ListData("Quadruple mode", CType(4, Long)))
-        CounterMode.Add(New ListData("Direct", CType(0, Long)))
+        CounterMode.Add(New ListData("Simple mode", 1))
+        CounterMode.Add(New ListData("Double mode", 2))
+        CounterMode.Add(New ListData("Quadruple mode", 4))
+        CounterMode.Add(New ListData("Direct", 0))
 
         ' Display and value members are set before DataSource. Binding the mode list fires
         ' LB_IC_Mode_SelectedIndexChanged, which rebinds LB_IC_Option, so SelectedValue must
@@ -137,9 +137,9 @@ Public Class CyclicAcquisition
         LB_IC_Mode.DataSource = CounterMode
 
         Dim ReadTime = New ArrayList
-        ReadTime.Add(New ListData("µs", CType(0, Long)))
-        ReadTime.Add(New ListData("ms", CType(1, Long)))
-        ReadTime.Add(New ListData("s", CType(2, Long)))
+        ReadTime.Add(New ListData("µs", 0))
+        ReadTime.Add(New ListData("ms", 1))
+        ReadTime.Add(New ListData("s", 2))
 
         LB_ReadTime.DisplayMember = "Item"
         LB_ReadTime.ValueMember = "Value"
