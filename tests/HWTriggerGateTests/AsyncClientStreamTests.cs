@@ -62,7 +62,7 @@ namespace HWTriggerGateTests
 			SendInPieces(0, 7, 13, 25, 35);
 			AssertBlock(0, stream.ReadData());
 			AssertBlock(40, stream.ReadData());
-			Assert.True(stream.Stoop());
+			Assert.True(stream.Stop());
 		}
 
 		[Fact]
@@ -73,19 +73,19 @@ namespace HWTriggerGateTests
 			SendInPieces(0, 3, 50, 27);
 			AssertBlock(0, stream.ReadData());
 			AssertBlock(40, stream.ReadData());
-			Assert.True(stream.Stoop());
+			Assert.True(stream.Stop());
 		}
 
 		[Fact]
-		public void Stoop_MakesWaitingReadDataReturnNull()
+		public void Stop_MakesWaitingReadDataReturnNull()
 		{
 			AsyncClientStream stream = NewStream();
 			Assert.True(stream.Start(programSide));
-			Thread stopper = new Thread(() => { Thread.Sleep(200); stream.Stoop(); });
+			Thread stopper = new Thread(() => { Thread.Sleep(200); stream.Stop(); });
 			stopper.Start();
 			Assert.Null(stream.ReadData());
 			stopper.Join();
-			Assert.False(stream.Stoop());
+			Assert.False(stream.Stop());
 		}
 
 		[Fact]
@@ -110,7 +110,7 @@ namespace HWTriggerGateTests
 			Task.Run(() => moduleSide.Send(set));
 			byte[] block = stream.ReadData();
 			Assert.Equal(7, block[set.Length - 1]);
-			Assert.True(stream.Stoop());
+			Assert.True(stream.Stop());
 		}
 	}
 }

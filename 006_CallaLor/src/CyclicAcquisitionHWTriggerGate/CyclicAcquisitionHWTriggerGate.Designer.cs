@@ -48,10 +48,10 @@ namespace CyclicAcquisitionHWTriggerGate
 			this.gateCounter2CheckBox = new System.Windows.Forms.CheckBox();
 			this.gateCounter1CheckBox = new System.Windows.Forms.CheckBox();
 			this.gateCounter0CheckBox = new System.Windows.Forms.CheckBox();
-			this.counter3Label = new System.Windows.Forms.CheckBox();
-			this.counter2Label = new System.Windows.Forms.CheckBox();
-			this.counter1Label = new System.Windows.Forms.CheckBox();
-			this.counter0Label = new System.Windows.Forms.CheckBox();
+			this.counter3CheckBox = new System.Windows.Forms.CheckBox();
+			this.counter2CheckBox = new System.Windows.Forms.CheckBox();
+			this.counter1CheckBox = new System.Windows.Forms.CheckBox();
+			this.counter0CheckBox = new System.Windows.Forms.CheckBox();
 			this.counterModeComboBox = new System.Windows.Forms.ComboBox();
 			this.helpGroupBox = new System.Windows.Forms.GroupBox();
 			this.acquisitionConfigurationGroupBox = new System.Windows.Forms.GroupBox();
@@ -177,10 +177,10 @@ namespace CyclicAcquisitionHWTriggerGate
 			this.counterConfigGroupBox.Controls.Add(this.gateCounter1CheckBox);
 			this.counterConfigGroupBox.Controls.Add(this.gateCounter0CheckBox);
 			this.counterConfigGroupBox.Controls.Add(triggerGateSelectionLabel);
-			this.counterConfigGroupBox.Controls.Add(this.counter3Label);
-			this.counterConfigGroupBox.Controls.Add(this.counter2Label);
-			this.counterConfigGroupBox.Controls.Add(this.counter1Label);
-			this.counterConfigGroupBox.Controls.Add(this.counter0Label);
+			this.counterConfigGroupBox.Controls.Add(this.counter3CheckBox);
+			this.counterConfigGroupBox.Controls.Add(this.counter2CheckBox);
+			this.counterConfigGroupBox.Controls.Add(this.counter1CheckBox);
+			this.counterConfigGroupBox.Controls.Add(this.counter0CheckBox);
 			this.counterConfigGroupBox.Controls.Add(counterSelectionLabel);
 			this.counterConfigGroupBox.Controls.Add(this.modeSelectionLabel);
 			this.counterConfigGroupBox.Controls.Add(this.counterModeComboBox);
@@ -235,57 +235,57 @@ namespace CyclicAcquisitionHWTriggerGate
 			this.gateCounter0CheckBox.TabIndex = 50;
 			this.gateCounter0CheckBox.UseVisualStyleBackColor = true;
 			// 
-			// counter3Label
+			// counter3CheckBox
 			// 
-			this.counter3Label.AutoSize = true;
-			this.counter3Label.Checked = true;
-			this.counter3Label.CheckState = System.Windows.Forms.CheckState.Checked;
-			this.counter3Label.Location = new System.Drawing.Point(344, 22);
-			this.counter3Label.Name = "counter3Label";
-			this.counter3Label.Size = new System.Drawing.Size(32, 17);
-			this.counter3Label.TabIndex = 7;
-			this.counter3Label.Text = "3";
-			this.counter3Label.UseVisualStyleBackColor = true;
-			this.counter3Label.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
+			this.counter3CheckBox.AutoSize = true;
+			this.counter3CheckBox.Checked = true;
+			this.counter3CheckBox.CheckState = System.Windows.Forms.CheckState.Checked;
+			this.counter3CheckBox.Location = new System.Drawing.Point(344, 22);
+			this.counter3CheckBox.Name = "counter3CheckBox";
+			this.counter3CheckBox.Size = new System.Drawing.Size(32, 17);
+			this.counter3CheckBox.TabIndex = 7;
+			this.counter3CheckBox.Text = "3";
+			this.counter3CheckBox.UseVisualStyleBackColor = true;
+			this.counter3CheckBox.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
 			// 
-			// counter2Label
+			// counter2CheckBox
 			// 
-			this.counter2Label.AutoSize = true;
-			this.counter2Label.Checked = true;
-			this.counter2Label.CheckState = System.Windows.Forms.CheckState.Checked;
-			this.counter2Label.Location = new System.Drawing.Point(306, 22);
-			this.counter2Label.Name = "counter2Label";
-			this.counter2Label.Size = new System.Drawing.Size(32, 17);
-			this.counter2Label.TabIndex = 6;
-			this.counter2Label.Text = "2";
-			this.counter2Label.UseVisualStyleBackColor = true;
-			this.counter2Label.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
+			this.counter2CheckBox.AutoSize = true;
+			this.counter2CheckBox.Checked = true;
+			this.counter2CheckBox.CheckState = System.Windows.Forms.CheckState.Checked;
+			this.counter2CheckBox.Location = new System.Drawing.Point(306, 22);
+			this.counter2CheckBox.Name = "counter2CheckBox";
+			this.counter2CheckBox.Size = new System.Drawing.Size(32, 17);
+			this.counter2CheckBox.TabIndex = 6;
+			this.counter2CheckBox.Text = "2";
+			this.counter2CheckBox.UseVisualStyleBackColor = true;
+			this.counter2CheckBox.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
 			// 
-			// counter1Label
+			// counter1CheckBox
 			// 
-			this.counter1Label.AutoSize = true;
-			this.counter1Label.Checked = true;
-			this.counter1Label.CheckState = System.Windows.Forms.CheckState.Checked;
-			this.counter1Label.Location = new System.Drawing.Point(268, 22);
-			this.counter1Label.Name = "counter1Label";
-			this.counter1Label.Size = new System.Drawing.Size(32, 17);
-			this.counter1Label.TabIndex = 5;
-			this.counter1Label.Text = "1";
-			this.counter1Label.UseVisualStyleBackColor = true;
-			this.counter1Label.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
+			this.counter1CheckBox.AutoSize = true;
+			this.counter1CheckBox.Checked = true;
+			this.counter1CheckBox.CheckState = System.Windows.Forms.CheckState.Checked;
+			this.counter1CheckBox.Location = new System.Drawing.Point(268, 22);
+			this.counter1CheckBox.Name = "counter1CheckBox";
+			this.counter1CheckBox.Size = new System.Drawing.Size(32, 17);
+			this.counter1CheckBox.TabIndex = 5;
+			this.counter1CheckBox.Text = "1";
+			this.counter1CheckBox.UseVisualStyleBackColor = true;
+			this.counter1CheckBox.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
 			// 
-			// counter0Label
+			// counter0CheckBox
 			// 
-			this.counter0Label.AutoSize = true;
-			this.counter0Label.Checked = true;
-			this.counter0Label.CheckState = System.Windows.Forms.CheckState.Checked;
-			this.counter0Label.Location = new System.Drawing.Point(230, 22);
-			this.counter0Label.Name = "counter0Label";
-			this.counter0Label.Size = new System.Drawing.Size(32, 17);
-			this.counter0Label.TabIndex = 4;
-			this.counter0Label.Text = "0";
-			this.counter0Label.UseVisualStyleBackColor = true;
-			this.counter0Label.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
+			this.counter0CheckBox.AutoSize = true;
+			this.counter0CheckBox.Checked = true;
+			this.counter0CheckBox.CheckState = System.Windows.Forms.CheckState.Checked;
+			this.counter0CheckBox.Location = new System.Drawing.Point(230, 22);
+			this.counter0CheckBox.Name = "counter0CheckBox";
+			this.counter0CheckBox.Size = new System.Drawing.Size(32, 17);
+			this.counter0CheckBox.TabIndex = 4;
+			this.counter0CheckBox.Text = "0";
+			this.counter0CheckBox.UseVisualStyleBackColor = true;
+			this.counter0CheckBox.CheckedChanged += new System.EventHandler(this.CH_Counter_CheckedChanged);
 			// 
 			// counterModeComboBox
 			// 
@@ -599,10 +599,10 @@ namespace CyclicAcquisitionHWTriggerGate
 
 		private System.Windows.Forms.GroupBox descriptionGroupBox;
 		private System.Windows.Forms.GroupBox counterConfigGroupBox;
-		private System.Windows.Forms.CheckBox counter3Label;
-		private System.Windows.Forms.CheckBox counter2Label;
-		private System.Windows.Forms.CheckBox counter1Label;
-		private System.Windows.Forms.CheckBox counter0Label;
+		private System.Windows.Forms.CheckBox counter3CheckBox;
+		private System.Windows.Forms.CheckBox counter2CheckBox;
+		private System.Windows.Forms.CheckBox counter1CheckBox;
+		private System.Windows.Forms.CheckBox counter0CheckBox;
 		private System.Windows.Forms.GroupBox helpGroupBox;
 		private System.Windows.Forms.GroupBox acquisitionConfigurationGroupBox;
 		private System.Windows.Forms.TextBox FIFOSizeTextbox;

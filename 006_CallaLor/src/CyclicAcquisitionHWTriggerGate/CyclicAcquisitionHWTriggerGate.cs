@@ -61,8 +61,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// Convert time_t format to [day Month Year HH:MM:SS.MS.US]
 		/// </summary>
-		/// <param _name="bBuffer">buffer holding the time stamp</param>
-		/// <param _name="iIndex">index of the time stamp in the buffer</param>
+		/// <param name="bBuffer">buffer holding the time stamp</param>
+		/// <param name="iIndex">index of the time stamp in the buffer</param>
 		/// <returns>date and time as string</returns>
 		public static string ConvertFromTime_T(byte[] bBuffer, int iIndex)
 		{
@@ -78,8 +78,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		{
 			// The low word is split into thousands and remainder for display; 123456 shows as
 			// ".123.456".
-			ulong ulMicroSeconds_Usec = (ulTimeStampLow) / 1000; //part ms of the PCI expected timestamp
-			ulong ulMicroSeconds_Usec2 = (ulTimeStampLow) % 1000; //part 100us of the PCI expected timestamp
+			ulong ulMilliseconds = (ulTimeStampLow) / 1000; //part ms of the PCI expected timestamp
+			ulong ulSubMilliseconds = (ulTimeStampLow) % 1000; //part 100us of the PCI expected timestamp
 
 			//Convert from Unix time_t format to .Net Datetime format
 			DateTime dtUnixTime = new DateTime(1970, 1, 1, 0, 0, 0, 0);
@@ -89,7 +89,7 @@ namespace CyclicAcquisitionHWTriggerGate
 			long lUTime = lBaseTicks + ((long)(ulTimeStampHigh) * 10000000);//the addition of the epoch time (from the PCI expected timestamp) in .Net Datetime format (1 .Net tick = 100nsec, 10000000 = value in second)
 			DateTime dtFriendlyTime = new DateTime(lUTime);
 
-			return (dtFriendlyTime.ToString() + "." + ulMicroSeconds_Usec.ToString("D3") + "." + ulMicroSeconds_Usec2.ToString("D3"));
+			return (dtFriendlyTime.ToString() + "." + ulMilliseconds.ToString("D3") + "." + ulSubMilliseconds.ToString("D3"));
 		}
 
 		#region Form event handle
@@ -109,10 +109,10 @@ namespace CyclicAcquisitionHWTriggerGate
 			// The array maps counter index 0 to 3 to its check box, and every per-counter loop
 			// indexes it by that number.
 			CounterList = new CheckBox[4];
-			CounterList[0] = counter0Label;
-			CounterList[1] = counter1Label;
-			CounterList[2] = counter2Label;
-			CounterList[3] = counter3Label;
+			CounterList[0] = counter0CheckBox;
+			CounterList[1] = counter1CheckBox;
+			CounterList[2] = counter2CheckBox;
+			CounterList[3] = counter3CheckBox;
 		}
 
 
@@ -147,8 +147,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// Connect to the module
 		/// </summary>
-		/// <param _name="sender"></param>
-		/// <param _name="e"></param>
+		/// <param name="sender"></param>
+		/// <param name="e"></param>
 		private void B_Connect_Click(object sender, EventArgs e)
 		{
 			byte[] pbyModuleType = new byte[200];
@@ -183,9 +183,9 @@ namespace CyclicAcquisitionHWTriggerGate
 				stopCounterAcquisitionButton.Enabled = false;
 				counterConfigGroupBox.Enabled = true;
 				acquisitionConfigurationGroupBox.Enabled = true;
-			} catch (Exception KeyExept)
+			} catch (Exception ex)
 			{
-				MessageBox.Show(KeyExept.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+				MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
 
 			}
 
@@ -195,8 +195,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// counter(s) initialization
 		/// </summary>
-		/// <param _name="sender"></param>
-		/// <param _name="e"></param>
+		/// <param name="sender"></param>
+		/// <param name="e"></param>
 		private void B_CounterInitialisation_Click(object sender, EventArgs e)
 		{
 			int pSysErrNo = 0;
@@ -245,8 +245,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// counter(s) release initialization
 		/// </summary>
-		/// <param _name="sender"></param>
-		/// <param _name="e"></param>
+		/// <param name="sender"></param>
+		/// <param name="e"></param>
 		private void B_CounterReleaseInitialisation_Click(object sender, EventArgs e)
 		{
 			int pSysErrNo = 0;
@@ -280,8 +280,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// clear counter(s) value
 		/// </summary>
-		/// <param _name="sender"></param>
-		/// <param _name="e"></param>
+		/// <param name="sender"></param>
+		/// <param name="e"></param>
 		private void B_ClearCounter_Click(object sender, EventArgs e)
 		{
 			int pSysErrNo=0;
@@ -304,8 +304,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// Start cyclic acquisition
 		/// </summary>
-		/// <param _name="sender"></param>
-		/// <param _name="e"></param>
+		/// <param name="sender"></param>
+		/// <param name="e"></param>
 		private void B_StartCounterAcquisition_Click(object sender, EventArgs e)
 		{
 			int pSysErrNo;
@@ -373,9 +373,9 @@ namespace CyclicAcquisitionHWTriggerGate
 				// never leaves a reader running.
 				oThread = new Thread(new ParameterizedThreadStart(ClientThreadFct));
 				DisplayText = "";
-			} catch (Exception KeyExcept)
+			} catch (Exception ex)
 			{
-				MessageBox.Show(KeyExcept.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+				MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
 				releaseDataServerConnection();
 				return;
 			}
@@ -406,7 +406,7 @@ namespace CyclicAcquisitionHWTriggerGate
 				//stop the asynchronous client
 				if (Client != null)
 				{
-					Client.Stoop();
+					Client.Stop();
 					Client = null;
 				}
 				//echange termination
@@ -420,9 +420,9 @@ namespace CyclicAcquisitionHWTriggerGate
 					SocketClient = null;
 				}
                 GC.Collect();
-			} catch (Exception KeyExcept)
+			} catch (Exception ex)
 			{
-				MessageBox.Show("Socket close connection exception occur : " + KeyExcept.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+				MessageBox.Show("Socket close connection exception occur : " + ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
 
 			}
 		}
@@ -431,8 +431,8 @@ namespace CyclicAcquisitionHWTriggerGate
 		/// <summary>
 		/// Stop cyclic acquisition
 		/// </summary>
-		/// <param _name="sender"></param>
-		/// <param _name="e"></param>
+		/// <param name="sender"></param>
+		/// <param name="e"></param>
 		private void B_StopCounterAcquisition_Click(object sender, EventArgs e)
 		{
 			int pSysErrNo;
@@ -452,9 +452,9 @@ namespace CyclicAcquisitionHWTriggerGate
 					}
 				}
 				releaseDataServerConnection();
-			} catch (Exception KeyExcept)
+			} catch (Exception ex)
 			{
-				MessageBox.Show(KeyExcept.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+				MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
 
 			}
 			counterInitialisationButton.Enabled = false;
@@ -475,10 +475,10 @@ namespace CyclicAcquisitionHWTriggerGate
 			// The thread reads the stream it was started with; a stop or restart may replace Client.
 			AsyncClientStream Client = (AsyncClientStream)Stream;
 			byte[] pbBuffer;
-			int counter = 0;
+			int frame = 0;
 			int SourceCounterNumber = 0;
 			int offset = 0;
-			uint uiCounterAndSatus = 0;
+			uint uiCounterAndStatus = 0;
 			UInt64 counter_source;
 			ulong acquisitionNumber = 0;
 			string text;
@@ -491,7 +491,7 @@ namespace CyclicAcquisitionHWTriggerGate
 			{
 				text = "";
 				offset = 0;
-				for (counter = 0; counter < Client.NbrOfFrames; counter++)
+				for (frame = 0; frame < Client.NbrOfFrames; frame++)
 				{
 					for (SourceCounterNumber = 0; SourceCounterNumber < Counters; SourceCounterNumber++)
 					{
@@ -499,15 +499,15 @@ namespace CyclicAcquisitionHWTriggerGate
 						// of the first selected counter come first, then those of the next. Each
 						// record is 20 bytes, so with 3 frames and 2 counters, frame 1 of the
 						// second counter starts at (1 + 3*1) * 20 = 80.
-						offset = (counter + (Client.NbrOfFrames * SourceCounterNumber)) * 5 * 4;
+						offset = (frame + (Client.NbrOfFrames * SourceCounterNumber)) * 5 * 4;
 						// time and date
 						text += "Acquisition counter: " + acquisitionNumber;
 						text += " / Time stamp: " + ConvertFromTime_T(pbBuffer, offset); offset += 8;
    						// counter number
-						uiCounterAndSatus = System.BitConverter.ToUInt32(pbBuffer, offset);
+						uiCounterAndStatus = System.BitConverter.ToUInt32(pbBuffer, offset);
 						// Only the two low bits carry the counter index, which covers counters 0
 						// to 3.
-						text += " / counter: " + ((uiCounterAndSatus) & 0x03); offset += 4;
+						text += " / counter: " + ((uiCounterAndStatus) & 0x03); offset += 4;
    						// source number
 						counter_source = System.BitConverter.ToUInt32(pbBuffer, offset);
 						text += " / source: " + ((counter_source) & 0x7FFFFFFF);offset += 4;//source

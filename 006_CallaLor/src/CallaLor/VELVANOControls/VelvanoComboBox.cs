@@ -1,7 +1,7 @@
 namespace CallaLor.VELVANOControls
 {
     /// <summary>
-    /// VELVANOControls.AdComboBox extend class of the standard ComboBox.
+    /// VELVANOControls.VelvanoComboBox extend class of the standard ComboBox.
     /// </summary>
     /// <remarks>
     /// Class include one more variable : Index.

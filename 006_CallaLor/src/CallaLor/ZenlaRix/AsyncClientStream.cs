@@ -164,7 +164,7 @@ namespace CallaLor.ZenlaRix
                     else
                     {
                         // A zero return means the peer closed the connection; the message is
-                        // skipped when Stoop has already cleared Initialised.
+                        // skipped when Stop has already cleared Initialised.
                         if (Initialised)
                         {
                             MessageBox.Show("MSX-E module have close the socket connection.\nThis stop the sample", "MSX-E sample error", MessageBoxButtons.OK, MessageBoxIcon.Warning);
@@ -177,7 +177,7 @@ namespace CallaLor.ZenlaRix
             }
             catch (Exception Ex)
             {
-                // Shutdown from Stoop can make Receive throw; with Initialised already false, that
+                // Shutdown from Stop can make Receive throw; with Initialised already false, that
                 // case stays silent.
                 if (Initialised)
                 {
@@ -245,7 +245,7 @@ namespace CallaLor.ZenlaRix
         /// Function to abord data reception.
         /// </summary>
         /// <returns>True if the abord command is successfull else false.</returns>
-	    public bool Stoop()
+	    public bool Stop()
 	    {
 		    if (Initialised) 
             {
