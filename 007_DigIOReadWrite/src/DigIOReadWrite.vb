@@ -171,7 +171,7 @@ Public Class DigIOReadWrite
         ' Stays 0 when the port is an input, so clicking such a button neither writes nor stops
         ' sampling.
         Dim ReturnError As Integer = 0
-        Dim DefaultResponse As Integer = 0
+        Dim SysErrNo As Integer = 0
 
         B_Control = sender
         ' Tag holds the channel number as text, "0" to "15". The port is the channel divided by
@@ -184,7 +184,7 @@ Public Class DigIOReadWrite
             If B_Control.Text = "Off" Then
                 'Call web method to write digital io channel value
                 Try
-                    ReturnError = MSXE170x.DigitalIOWriteChannelValue(ChannelToControl, 1, DefaultResponse)
+                    ReturnError = MSXE170x.DigitalIOWriteChannelValue(ChannelToControl, 1, SysErrNo)
                     If ReturnError <> 0 Then
                         'If return error is different from 0 then display an error message
                         MessageBox.Show("DigitalIOWriteChannelValue Error : " & ReturnError.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -203,7 +203,7 @@ Public Class DigIOReadWrite
                 'If button text is "On", we want to set the channel to off
                 'Call web method to write digital io channel value
                 Try
-                    ReturnError = MSXE170x.DigitalIOWriteChannelValue(ChannelToControl, 0, DefaultResponse)
+                    ReturnError = MSXE170x.DigitalIOWriteChannelValue(ChannelToControl, 0, SysErrNo)
                     If ReturnError <> 0 Then
                         'If return error is different from 0 then display an error message
                         MessageBox.Show("DigitalIOWriteChannelValue Error : " & ReturnError.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -237,7 +237,7 @@ Public Class DigIOReadWrite
 
         'Variables declaration
         Dim ReturnError As Integer
-        Dim DefaultResponse As Integer
+        Dim SysErrNo As Integer
         Dim ReadResponse As MSXE170x_WebReference.DefaultResponse
         Dim PortIndex As ULong
         Dim ChannelIndex As ULong
@@ -296,7 +296,7 @@ Public Class DigIOReadWrite
                 ' The selected index goes to the module as the port direction, 0 for input and 1
                 ' for output. The loop stops at the first failing port, leaving later ports
                 ' unconfigured.
-                ReturnError = MSXE170x.DigitalIOInitPortConfiguration(PortIndex, CB_Port(PortIndex).SelectedIndex, DefaultResponse)
+                ReturnError = MSXE170x.DigitalIOInitPortConfiguration(PortIndex, CB_Port(PortIndex).SelectedIndex, SysErrNo)
                 If ReturnError <> 0 Then
                     'If return error is different from 0 then display an error message
                     MessageBox.Show("DigitalIOInitPortConfiguration Error : " & ReturnError.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
