@@ -161,13 +161,10 @@ Public Class DigIOShortCircuit
     End Sub
 
     Private Sub B_TestShortCircuit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles B_TestShortCircuit.Click
-        Dim iReturnValue As Integer
-        Dim syserrno As Integer
         Dim TestShortCircuitReply As MSXE170x_WebReference.DefaultResponse
-        Dim m_to_bin As String
+        Dim BinaryMask As String
         Dim InputData As System.UInt64
         Dim k As Int32
-        syserrno = 0
         k = 0
         Dim byteSyserror As Byte()
         ' A 256-byte buffer (indices 0 to 255) receives the error text from Strerror.
@@ -193,16 +190,16 @@ Public Class DigIOShortCircuit
 
                 If InputData <> 0 Then
                     'Convert mask to bin
-                    m_to_bin = ""
+                    BinaryMask = ""
 
                     ' Only bits 0 to 15 are printed, highest first, one per channel written in the
                     ' init step. For example, mask 5 gives "0000000000000101".
                     k = CInt(InputData)
                     For i As Integer = 16 To 1 Step -1
                         If (k And 1 << (i - 1)) <> 0 Then  ' 2^(i-1) is digit i
-                            m_to_bin = m_to_bin & "1"
+                            BinaryMask = BinaryMask & "1"
                         Else
-                            m_to_bin = m_to_bin & "0"
+                            BinaryMask = BinaryMask & "0"
                         End If
                     Next i
 
@@ -211,7 +208,7 @@ Public Class DigIOShortCircuit
                     ' The mask text is longer than the default message, so the label is widened;
                     ' the no-fault branch restores 280.
                     label3.Width = 560
-                    label3.Text = "!! Short circuit detected with mask " & m_to_bin & " !!"
+                    label3.Text = "!! Short circuit detected with mask " & BinaryMask & " !!"
                     label3.ForeColor = System.Drawing.Color.Red
                     ' Rearm is only offered when the mask shows at least one shorted channel.
                     B_Rearm.Enabled = True
