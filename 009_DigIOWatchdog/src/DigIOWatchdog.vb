@@ -58,11 +58,11 @@ Partial Public Class DigIOWatchdog
 
     Private Sub B_InitPorts_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_InitPorts.Click
         Dim ErrorCode As Integer
-        Dim reply As Integer
-        Dim ports As ULong = 0
+        Dim SysErrNo As Integer
+        Dim port As ULong = 0
         Dim Octet As ULong
 
-        reply = 0
+        SysErrNo = 0
         ErrorCode = 0
         If ((TB_IPAddress_0.Text.ToString() = "") Or (TB_IPAddress_1.Text.ToString() = "") Or (TB_IPAddress_2.Text.ToString() = "") Or (TB_IPAddress_3.Text.ToString() = "")) Then
             MessageBox.Show("The IP address you enter is not valid, please try again.", "IP address error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -85,9 +85,9 @@ Partial Public Class DigIOWatchdog
 
                             ' Ports 0 to 7 are configured one by one; the loop stops at the first
                             ' error or exception.
-                            For ports = 0 To 7 Step 1
+                            For port = 0 To 7 Step 1
                                 Try
-                                    ErrorCode = MSXE170x.DigitalIOInitPortConfiguration(ports, 1, reply)
+                                    ErrorCode = MSXE170x.DigitalIOInitPortConfiguration(port, 1, SysErrNo)
                                     If (ErrorCode <> 0) Then
                                         MessageBox.Show("DigitalIOInitPortConfiguration Error : " & ErrorCode.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                         Exit For
@@ -99,11 +99,11 @@ Partial Public Class DigIOWatchdog
                                 End Try
                             Next
                             ' ErrorCode keeps the first failure from the port loop (-1 for an
-                            ' exception), so the watchdog is only started when all eight ports
+                            ' exception), so the watchdog is only started when all eight port
                             ' were configured.
                             If ErrorCode = 0 Then
                                 Try
-                                    ErrorCode = MSXE170x.IOWatchdogInitAndStart(1, 2000, 0, 0, reply)
+                                    ErrorCode = MSXE170x.IOWatchdogInitAndStart(1, 2000, 0, 0, SysErrNo)
                                     If (ErrorCode <> 0) Then
                                         MessageBox.Show("IOWatchdogInitAndStart Error : " & ErrorCode.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                                         Exit Sub
@@ -139,17 +139,17 @@ Partial Public Class DigIOWatchdog
 
     Private Sub B_SetOutputsHigh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_SetOutputsHigh.Click
         Dim ErrorCode As Integer
-        Dim reply As Integer
-        Dim channels As ULong = 0
-        reply = 0
+        Dim SysErrNo As Integer
+        Dim channel As ULong = 0
+        SysErrNo = 0
         ErrorCode = 0
-        channels = 0
+        channel = 0
 
         ' Channels 0 to 15 are written with 1 in order and the loop stops at the first nonzero
         ' return or exception.
-        For channels = 0 To 15 Step 1
+        For channel = 0 To 15 Step 1
             Try
-                ErrorCode = MSXE170x.DigitalIOWriteChannelValue(channels, 1, reply)
+                ErrorCode = MSXE170x.DigitalIOWriteChannelValue(channel, 1, SysErrNo)
                 If (ErrorCode <> 0) Then
                     MessageBox.Show("DigitalIOWriteChannelValue Error : " & ErrorCode.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit For
@@ -160,7 +160,7 @@ Partial Public Class DigIOWatchdog
                 Exit For
 
             End Try
-        Next channels
+        Next channel
 
         ' A failed write stops the watchdog and resets the buttons.
         If (ErrorCode <> 0) Then
@@ -173,7 +173,7 @@ Partial Public Class DigIOWatchdog
 
     Private Sub B_StopWatchdog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_StopWatchdog.Click
         Dim ErrorCode As Integer = 0
-        Dim reply As Integer = 0
+        Dim SysErrNo As Integer = 0
 
         ' Acts only while the stop button is enabled, i.e. after a successful start, so closing
         ' the form or re-initialising can call this unconditionally without a stray stop request.
@@ -182,7 +182,7 @@ Partial Public Class DigIOWatchdog
             ' the stop; if the stop fails the timer stays off and the buttons keep their state.
             Me.TestTimer.Enabled = False
             Try
-                ErrorCode = MSXE170x.IOWatchdogStopAndRelease(0, reply)
+                ErrorCode = MSXE170x.IOWatchdogStopAndRelease(0, SysErrNo)
                 If (ErrorCode <> 0) Then
                     MessageBox.Show("IOWatchdogStopAndRelease Error : " & ErrorCode.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
@@ -201,25 +201,22 @@ Partial Public Class DigIOWatchdog
     End Sub
 
     Private Sub TestTimer_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TestTimer.Tick
-        Dim ErrorCode As MSXE170x_WebReference.DefaultResponse
-        Dim reply As Integer
+        Dim Response As MSXE170x_WebReference.DefaultResponse
         Dim LogicalStateString As String
         Dim OutputValue As ULong = 0
         Dim TIMEOUT As ULong = 0
         Dim ControlAndStatus As ULong = 0
 
-        reply = 0
-
         Try
             ' Bit 0 of ControlAndStatus means running and bit 1 means run down; for example 3
             ' shows "Running, Run down".
-            ErrorCode = MSXE170x.IOWatchdogGetStatusAndValue(0, ControlAndStatus, OutputValue, TIMEOUT)
+            Response = MSXE170x.IOWatchdogGetStatusAndValue(0, ControlAndStatus, OutputValue, TIMEOUT)
 
-            If (ErrorCode.iReturnValue <> 0) Then
+            If (Response.iReturnValue <> 0) Then
                 ' No tick may run while the box is open.
                 Me.TestTimer.Enabled = False
-                MessageBox.Show("IOWatchdogGetStatusAndValue Error : " & ErrorCode.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                ' Exit Try leaves ErrorCode nonzero, so the check after the block stops the
+                MessageBox.Show("IOWatchdogGetStatusAndValue Error : " & Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                ' Exit Try leaves Response.iReturnValue nonzero, so the check after the block stops the
                 ' watchdog.
                 Exit Try
             End If
@@ -241,12 +238,12 @@ Partial Public Class DigIOWatchdog
             Me.label3.Text = "Watchdog status: " & LogicalStateString & ", value: " & OutputValue.ToString()
 
         Catch ex As Exception
-            ErrorCode.iReturnValue = -1
+            Response.iReturnValue = -1
             Me.TestTimer.Enabled = False
             MessageBox.Show("WatchdogGetStatusAndValue Exception occur : " & ex.Message, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
-        If (ErrorCode.iReturnValue <> 0) Then
+        If (Response.iReturnValue <> 0) Then
             ' Ethernet link is down ever stop the watchdog
             Call B_StopWatchdog_Click(sender, e)
         End If
