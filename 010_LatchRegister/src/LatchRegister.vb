@@ -126,7 +126,7 @@ Public Class LatchRegister
         End If
 
         Try
-            RetVal = MSXE170x.MFIncCounterInit((CType(CounterIndex, ULong)), (CType(CounterMode, ULong)), (CType(CounterOption, ULong)), CType(0, ULong), CType(0, ULong), CType(0, ULong), CType(0, ULong), RetCode)
+            RetVal = MSXE170x.MFIncCounterInit(CounterIndex, CounterMode, CounterOption, 0, 0, 0, 0, RetCode)
             If (RetVal <> 0) Then
                 ' function error
                 MessageBox.Show("MFIncCounterInit Error : " & RetVal.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -183,7 +183,7 @@ Public Class LatchRegister
             Exit Sub
         End If
         Try
-            RetVal = MSXE170x.MFIncCounterWrite32BitValue((CType(CounterIndex, ULong)), (CType(CounterValue, ULong)), RetCode)
+            RetVal = MSXE170x.MFIncCounterWrite32BitValue(CounterIndex, CounterValue, RetCode)
             If (RetVal <> 0) Then
                 ' function error
                 MessageBox.Show("MFIncCounterWrite32BitValue Error : " & RetVal.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -202,7 +202,7 @@ Public Class LatchRegister
 
         CounterIndex = Val(Me.comboBox1.SelectedIndex)
         Try
-            RetVal = MSXE170x.MFIncCounterClear((CType(CounterIndex, ULong)), RetCode)
+            RetVal = MSXE170x.MFIncCounterClear(CounterIndex, RetCode)
             If (RetVal <> 0) Then
                 ' function error
                 MessageBox.Show("MFIncCounterClear Error : " & RetVal.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -228,7 +228,7 @@ Public Class LatchRegister
             ' A running function and its data stream are stopped before the counter is released.
             Me.button5_Click(sender, e)
             Try
-                RetVal = MSXE170x.MFIncCounterRelease((CType(CounterIndex, ULong)), RetCode)
+                RetVal = MSXE170x.MFIncCounterRelease(CounterIndex, RetCode)
                 If (RetVal <> 0) Then
                     ' function error
                     MessageBox.Show("MFIncCounterRelease Error : " & RetVal.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -336,8 +336,8 @@ Public Class LatchRegister
         Dim CounterTimeStamp As ULong
         Dim CounterTimeStampFract As ULong
         Dim CounterValue As ULong
-        Dim timestamp As Integer
-        Dim timestamp_fract As Integer
+        Dim milli As Integer
+        Dim micro As Integer
 
         Try
             Response = MSXE170x.MFIncCounterRead32BitValue(CounterIndex, CounterValue, CounterTimeStampFract, CounterTimeStamp)
@@ -361,9 +361,9 @@ Public Class LatchRegister
             Else
                 ' The fraction is split into two three-digit groups. For example, 123456 shows as
                 ' "123.456" and 5007 shows as "005.007".
-                timestamp = CType(CounterTimeStampFract, Integer) \ 1000
-                timestamp_fract = CType(CounterTimeStampFract, Integer) Mod 1000
-                Me.label3.Text = "Counter value: " & CounterValue.ToString & ", time stamp: " & Me.ConvertFromTime_T(CType(CounterTimeStamp, Integer)).ToString & "." & timestamp.ToString("D3") & "." & timestamp_fract.ToString("D3")
+                milli = CType(CounterTimeStampFract, Integer) \ 1000
+                micro = CType(CounterTimeStampFract, Integer) Mod 1000
+                Me.label3.Text = "Counter value: " & CounterValue.ToString & ", time stamp: " & Me.ConvertFromTime_T(CType(CounterTimeStamp, Integer)).ToString & "." & milli.ToString("D3") & "." & micro.ToString("D3")
             End If
         Catch ex As Exception
             ' function error
@@ -388,7 +388,7 @@ Public Class LatchRegister
 
         Dim ClientThread As Thread
 
-        Dim CntIndex As ULong = 0
+        Dim CounterIndex As ULong = 0
         Dim LatchIndex As ULong = 0
         Dim LatchTriggerEdge As ULong = 0
         Dim LatchTriggerCount As ULong = 0
@@ -396,19 +396,18 @@ Public Class LatchRegister
         Dim RetCode As Integer = 0
         Dim RetVal As Integer = 0
 
-        CntIndex = CType(Me.comboBox1.SelectedIndex, ULong)
-        LatchIndex = CType(Me.comboBox6.SelectedIndex, ULong)
+        CounterIndex = Me.comboBox1.SelectedIndex
+        LatchIndex = Me.comboBox6.SelectedIndex
         If (Me.comboBox9.SelectedIndex <> -1) Then
             ' Adding 1 sends rising = 1, falling = 2 and both = 3. The value stays 0 when no edge
             ' is selected.
-            LatchTriggerEdge = CType(CType(Me.comboBox9.SelectedIndex, ULong) + 1, ULong)
+            LatchTriggerEdge = Me.comboBox9.SelectedIndex + 1
         End If
 
         ' check latch register trigger count
         If (Me.textBox2.Text <> "") Then
             ' The trigger count must be a whole number in 1..65535.
             If (UInt64.TryParse(Me.textBox2.Text, LatchTriggerCount) AndAlso LatchTriggerCount >= 1 And LatchTriggerCount <= 65535) Then
-                LatchTriggerCount = Convert.ToUInt64(Me.textBox2.Text.ToString)
             Else
                 MessageBox.Show("The latch register trigger count must be comprised between 1 and 65535.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
@@ -422,7 +421,6 @@ Public Class LatchRegister
         If (Me.textBox3.Text <> "") Then
             ' The filter time must be a whole number in 0..65535.
             If (UInt64.TryParse(Me.textBox3.Text, LatchFilter) AndAlso LatchFilter <= 65535) Then
-                LatchFilter = Convert.ToUInt64(Me.textBox3.Text.ToString)
             Else
                 MessageBox.Show("The latch register trigger filter time must be comprised between 0 and 65535.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
@@ -436,7 +434,7 @@ Public Class LatchRegister
 
             'hardware latch register
             If (LatchIndex = 0) Then
-                RetVal = MX_Global.SetHardwareTriggerFilterTime(CType(LatchFilter, ULong), CType(0, ULong), RetCode)
+                RetVal = MX_Global.SetHardwareTriggerFilterTime(LatchFilter, 0, RetCode)
             End If
             If (RetVal <> 0) Then
                 ' function error
@@ -445,7 +443,7 @@ Public Class LatchRegister
             End If
 
             'initialise latch register
-            RetVal = MSXE170x.MFIncCounterInitAndEnableLatchRegister(CType(CntIndex, ULong), CType(LatchIndex, ULong), CType(LatchTriggerEdge, ULong), CType(LatchTriggerCount, ULong), CType(0, ULong), RetCode)
+            RetVal = MSXE170x.MFIncCounterInitAndEnableLatchRegister(CounterIndex, LatchIndex, LatchTriggerEdge, LatchTriggerCount, 0, RetCode)
             If (RetVal <> 0) Then
                 ' function error
                 MessageBox.Show("MFIncCounterInitAndEnableLatchRegister Error : " & RetVal.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -529,7 +527,7 @@ Public Class LatchRegister
         ' running when nothing was armed.
         If (Me.button5.Enabled = True) Then
             Try
-                RetVal = MSXE170x.MFIncCounterDisableAndReleaseLatchRegister(CType(Val(Me.comboBox1.SelectedIndex), ULong), CType(Val(Me.comboBox6.SelectedIndex), ULong), CType(0, ULong), RetCode)
+                RetVal = MSXE170x.MFIncCounterDisableAndReleaseLatchRegister(Val(Me.comboBox1.SelectedIndex), Val(Me.comboBox6.SelectedIndex), 0, RetCode)
                 If (RetVal <> 0) Then
                     ' function error
                     MessageBox.Show("MFIncCounterDisableAndReleaseLatchRegister Error : " & RetVal.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -567,28 +565,28 @@ Public Class LatchRegister
                 Exit While
             End If
 
-            Dim ID As Long, Length As Long
-            Dim cnt As Long
+            Dim TimeStampUS As Long, TimeStamp As Long
+            Dim CounterIndex As Long
 
             ' Each frame is 20 bytes read as five 32-bit integers at offsets 0, 4, 8, 12 and 16.
             ' The value at offset 0 feeds the sub-second part of the time stamp and the value at
             ' offset 4 gives the seconds since 1970.
-            ID = BitConverter.ToInt32(Data, 0)
-            Length = BitConverter.ToInt32(Data, 4)
+            TimeStampUS = BitConverter.ToInt32(Data, 0)
+            TimeStamp = BitConverter.ToInt32(Data, 4)
 
-            cnt = BitConverter.ToInt32(Data, 8)
-            Dim typeevent As Long = BitConverter.ToInt32(Data, 12)
+            CounterIndex = BitConverter.ToInt32(Data, 8)
+            Dim EventType As Long = BitConverter.ToInt32(Data, 12)
             Dim value As Long = BitConverter.ToInt32(Data, 16)
-            Dim timestamp As Integer
-            Dim timestamp_fract As Integer
+            Dim milli As Integer
+            Dim micro As Integer
 
             ' latch register occurs / reset and latch register occurs
-            If (typeevent = 2) Or (typeevent = 3) Then
-                timestamp = CType(ID, Integer) \ 1000
-                timestamp_fract = CType(ID, Integer) Mod 1000
+            If (EventType = 2) Or (EventType = 3) Then
+                milli = CType(TimeStampUS, Integer) \ 1000
+                micro = CType(TimeStampUS, Integer) Mod 1000
                 ' Only this string is written from the worker thread. DisplayTimer copies it to
                 ' label11 on the UI thread, so the worker never touches a control directly.
-                Me.DisplayText = "Latch register occurs on counter " & cnt.ToString & " : " & value.ToString & ", time stamp: " & Me.ConvertFromTime_T(Length).ToString & "." & timestamp.ToString("D3") & "." & timestamp_fract.ToString("D3")
+                Me.DisplayText = "Latch register occurs on counter " & CounterIndex.ToString & " : " & value.ToString & ", time stamp: " & Me.ConvertFromTime_T(TimeStamp).ToString & "." & milli.ToString("D3") & "." & micro.ToString("D3")
             End If
         End While
     End Sub
