@@ -41,9 +41,9 @@ Public Class ReadWriteClear
     Private Sub button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button1.Click
         Dim CounterInitReturn As Integer = Nothing
         Dim SelectedCounter As Long = Nothing
-        Dim CounterModeHysteresisCheck As Long = Nothing
+        Dim CounterMode As Long = Nothing
         Dim SelectedCounterOption As Long = Nothing
-        Dim CounterMode As Integer = Nothing
+        Dim SysErrNo As Integer = Nothing
 
         ' This empty check is needed because Val("") is 0, which would pass the range tests below.
         If (TB_IPAddress_0.Text.ToString = "") Or (TB_IPAddress_1.Text.ToString = "") Or (TB_IPAddress_2.Text.ToString = "") Or (TB_IPAddress_3.Text.ToString = "") Then
@@ -66,18 +66,18 @@ Public Class ReadWriteClear
                         ' MFIncCounterInit differ. With no selection the value stays 0.
                         Select Case comboBox2.SelectedIndex
                             Case 0
-                                CounterModeHysteresisCheck = 0
+                                CounterMode = 0
                             Case 1
-                                CounterModeHysteresisCheck = 1
+                                CounterMode = 1
                             Case 2
-                                CounterModeHysteresisCheck = 2
+                                CounterMode = 2
                             Case 3
-                                CounterModeHysteresisCheck = 4
+                                CounterMode = 4
                         End Select
                         ' Mode 0 takes its option from comboBox5 and every other mode from
                         ' comboBox3. This must match the visibility swap in
                         ' comboBox2_SelectedIndexChanged.
-                        If (CounterModeHysteresisCheck = 0) Then
+                        If (CounterMode = 0) Then
                             SelectedCounterOption = Val(comboBox5.SelectedIndex)
                         Else
                             SelectedCounterOption = Val(comboBox3.SelectedIndex)
@@ -85,9 +85,9 @@ Public Class ReadWriteClear
 
                         Try
                             ' Counter and option are passed as list indices. The four zeros and
-                            ' the CounterMode output are not used afterwards. A negative value
+                            ' the SysErrNo output are not used afterwards. A negative value
                             ' makes Convert.ToUInt64 throw, which the Catch handles.
-                            CounterInitReturn = MSXE170x.MFIncCounterInit(Convert.ToUInt64(SelectedCounter), Convert.ToUInt64(CounterModeHysteresisCheck), Convert.ToUInt64(SelectedCounterOption), Convert.ToUInt64(0), Convert.ToUInt64(0), Convert.ToUInt64(0), Convert.ToUInt64(0), CounterMode)
+                            CounterInitReturn = MSXE170x.MFIncCounterInit(Convert.ToUInt64(SelectedCounter), Convert.ToUInt64(CounterMode), Convert.ToUInt64(SelectedCounterOption), 0, 0, 0, 0, SysErrNo)
                             If CounterInitReturn <> 0 Then
                                 MessageBox.Show("MFIncCounterInit Error : " + CounterInitReturn.ToString, "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                             Else
@@ -305,17 +305,17 @@ Public Class ReadWriteClear
     'This timer event is here to read the counter value every 250 milliseconds and display it on the corresponding label
     Private Sub timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timer1.Tick
         Dim CounterValue As ULong = Nothing
-        Dim CounterTimeStamp As ULong = Nothing
+        Dim CounterTimeStampUS As ULong = Nothing
         Dim CounterDateTime As ULong = Nothing
         ' The timer only runs after a successful start, so a counter is always selected here.
         Dim SelectedCounter As ULong = Convert.ToUInt64(Val(comboBox1.SelectedIndex))
-        Dim TimeStamp_Sec As Integer = Nothing
         Dim TimeStamp_Msec As Integer = Nothing
+        Dim TimeStamp_Usec As Integer = Nothing
 
         Try
-            ' CounterValue, CounterTimeStamp and CounterDateTime are filled in by this call. The
+            ' CounterValue, CounterTimeStampUS and CounterDateTime are filled in by this call. The
             ' return code is in Response.
-            Response = MSXE170x.MFIncCounterRead32BitValue(SelectedCounter, CounterValue, CounterTimeStamp, CounterDateTime)
+            Response = MSXE170x.MFIncCounterRead32BitValue(SelectedCounter, CounterValue, CounterTimeStampUS, CounterDateTime)
             If Response.iReturnValue <> 0 Then
                 button18.Enabled = False
                 button3.Enabled = False
@@ -333,12 +333,12 @@ Public Class ReadWriteClear
                 ' The stamp is split into thousands and a remainder below 1000, e.g. 12345 gives a
                 ' remainder of 345. Convert.ToInt32 throws above Int32.MaxValue, which lands in
                 ' the Catch below and stops polling.
-                TimeStamp_Sec = Convert.ToInt32(CounterTimeStamp) \ 1000
-                TimeStamp_Msec = Convert.ToInt32(CounterTimeStamp) Mod 1000
+                TimeStamp_Msec = Convert.ToInt32(CounterTimeStampUS) \ 1000
+                TimeStamp_Usec = Convert.ToInt32(CounterTimeStampUS) Mod 1000
 
                 ' D3 pads each part to three digits, so a remainder of 7 shows as "007". The date
                 ' part uses the current culture format.
-                label3.Text = "Counter value: " + CounterValue.ToString + ", time stamp: " + ConvertFromTime_T(Convert.ToInt32(CounterDateTime)).ToString + "." + TimeStamp_Sec.ToString("D3") + "." + TimeStamp_Msec.ToString("D3")
+                label3.Text = "Counter value: " + CounterValue.ToString + ", time stamp: " + ConvertFromTime_T(Convert.ToInt32(CounterDateTime)).ToString + "." + TimeStamp_Msec.ToString("D3") + "." + TimeStamp_Usec.ToString("D3")
             End If
         Catch ex As Exception
             button18.Enabled = False
