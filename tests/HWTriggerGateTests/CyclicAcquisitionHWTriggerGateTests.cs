@@ -24,7 +24,7 @@ namespace HWTriggerGateTests
 		private static FormDriver Initialised(params int[] counters)
 		{
 			FormDriver driver = Connected();
-			for (int i = 0; i < 4; i++) driver.Find<CheckBox>("counter" + i + "Label").Checked = counters.Contains(i);
+			for (int i = 0; i < 4; i++) driver.Find<CheckBox>("counter" + i + "CheckBox").Checked = counters.Contains(i);
 			driver.Click("counterInitialisationButton");
 			Assert.Empty(driver.MessageBoxTexts);
 			return driver;
