@@ -99,7 +99,7 @@ Partial Public Class DigIOWatchdog
                                 End Try
                             Next
                             ' ErrorCode keeps the first failure from the port loop (-1 for an
-                            ' exception), so the watchdog is only started when all eight port
+                            ' exception), so the watchdog is only started when all eight ports
                             ' were configured.
                             If ErrorCode = 0 Then
                                 Try
@@ -216,8 +216,8 @@ Partial Public Class DigIOWatchdog
                 ' No tick may run while the box is open.
                 Me.TestTimer.Enabled = False
                 MessageBox.Show("IOWatchdogGetStatusAndValue Error : " & Response.iReturnValue.ToString(), "Function error", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                ' Exit Try leaves Response.iReturnValue nonzero, so the check after the block stops the
-                ' watchdog.
+                ' Exit Try leaves Response.iReturnValue nonzero, so the check after the block
+                ' stops the watchdog.
                 Exit Try
             End If
 

@@ -407,8 +407,7 @@ Public Class LatchRegister
         ' check latch register trigger count
         If (Me.textBox2.Text <> "") Then
             ' The trigger count must be a whole number in 1..65535.
-            If (UInt64.TryParse(Me.textBox2.Text, LatchTriggerCount) AndAlso LatchTriggerCount >= 1 And LatchTriggerCount <= 65535) Then
-            Else
+            If Not (UInt64.TryParse(Me.textBox2.Text, LatchTriggerCount) AndAlso LatchTriggerCount >= 1 And LatchTriggerCount <= 65535) Then
                 MessageBox.Show("The latch register trigger count must be comprised between 1 and 65535.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
@@ -420,8 +419,7 @@ Public Class LatchRegister
         ' check latch register trigger filter
         If (Me.textBox3.Text <> "") Then
             ' The filter time must be a whole number in 0..65535.
-            If (UInt64.TryParse(Me.textBox3.Text, LatchFilter) AndAlso LatchFilter <= 65535) Then
-            Else
+            If Not (UInt64.TryParse(Me.textBox3.Text, LatchFilter) AndAlso LatchFilter <= 65535) Then
                 MessageBox.Show("The latch register trigger filter time must be comprised between 0 and 65535.", "Parameter error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
             End If
